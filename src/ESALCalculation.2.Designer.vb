@@ -1,0 +1,57 @@
+Partial Class ESALCalculation
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Button3 As System.Windows.Forms.Button
+    Friend WithEvents Button2 As System.Windows.Forms.Button
+    Friend WithEvents HistoricESALTxt As System.Windows.Forms.TextBox
+    Friend WithEvents Label22 As System.Windows.Forms.Label
+    Friend WithEvents Label21 As System.Windows.Forms.Label
+    Friend WithEvents DesignESALTxt As System.Windows.Forms.TextBox
+    Friend WithEvents Button1 As System.Windows.Forms.Button
+    Friend WithEvents GroupBox2 As System.Windows.Forms.GroupBox
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents HistLane6PTxt As System.Windows.Forms.TextBox
+    Friend WithEvents Label9 As System.Windows.Forms.Label
+    Friend WithEvents Label16 As System.Windows.Forms.Label
+    Friend WithEvents Label18 As System.Windows.Forms.Label
+    Friend WithEvents Hist2AxlAADT As System.Windows.Forms.TextBox
+    Friend WithEvents Hist6AxlAADT As System.Windows.Forms.TextBox
+    Friend WithEvents HistLane5PTxt As System.Windows.Forms.TextBox
+    Friend WithEvents HistLane1PTxt As System.Windows.Forms.TextBox
+    Friend WithEvents HistLane4PTxt As System.Windows.Forms.TextBox
+    Friend WithEvents Hist5AxlAADT As System.Windows.Forms.TextBox
+    Friend WithEvents HistLane3PTxt As System.Windows.Forms.TextBox
+    Friend WithEvents HistLane2PTxt As System.Windows.Forms.TextBox
+    Friend WithEvents Label34 As System.Windows.Forms.Label
+    Friend WithEvents Hist3AxlAADT As System.Windows.Forms.TextBox
+    Friend WithEvents Hist4AxlAADT As System.Windows.Forms.TextBox
+    Friend WithEvents Hist2AxlLF As System.Windows.Forms.TextBox
+    Friend WithEvents Hist6AxlLF As System.Windows.Forms.TextBox
+    Friend WithEvents Hist5AxlLF As System.Windows.Forms.TextBox
+    Friend WithEvents Hist3AxlLF As System.Windows.Forms.TextBox
+    Friend WithEvents Hist4AxlLF As System.Windows.Forms.TextBox
+    Friend WithEvents BackCastTxt As System.Windows.Forms.TextBox
+    Friend WithEvents HistoricYearTxt As System.Windows.Forms.TextBox
+    Friend WithEvents Label30 As System.Windows.Forms.Label
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
+    Friend WithEvents Label29 As System.Windows.Forms.Label
+    Friend WithEvents BaseLane6PTxt As System.Windows.Forms.TextBox
+    Friend WithEvents Label28 As System.Windows.Forms.Label
+    Friend WithEvents Label15 As System.Windows.Forms.Label
+    Friend WithEvents Label17 As System.Windows.Forms.Label
+    Friend WithEvents Label14 As System.Windows.Forms.Label
+    Friend WithEvents Base2AxlAADT As System.Windows.Forms.TextBox
+    Friend WithEvents Label13 As System.Windows.Forms.Label
+    Friend WithEvents Base6AxlAADT As System.Windows.Forms.TextBox
+    Friend WithEvents Label12 As System.Windows.Forms.Label
+    Friend WithEvents BaseLane5pTxt As System.Windows.Forms.TextBox
+    Friend WithEvents BaseLane1PTxt As System.Windows.Forms.TextBox
+    Friend WithEvents BaseLane4PTxt As System.Windows.Forms.TextBox
+    Friend WithEvents Base5AxlAADT As System.Windows.Forms.TextBox
+    Friend WithEvents BaseLane3PTxt As System.Windows.Forms.TextBox
+    Friend WithEvents BaseLane2PTxt As System.Windows.Forms.TextBox
+    Friend WithEvents Label10 As System.Windows.Forms.Label
+    Friend WithEvents Label23 As System.Windows.Forms.Label
+    Friend WithEvents Label20 As System.Windows.Forms.Label
+End Class

@@ -1,0 +1,57 @@
+Partial Class LifeCycleCost
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents TotTreatAreaTxt As System.Windows.Forms.TextBox
+    Friend WithEvents ProjMileTxt As System.Windows.Forms.TextBox
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents NumAltCombo As System.Windows.Forms.ComboBox
+    Friend WithEvents RuralButton As System.Windows.Forms.RadioButton
+    Friend WithEvents UrbanButton As System.Windows.Forms.RadioButton
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents Label8 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
+    Friend WithEvents CreateWSButton As System.Windows.Forms.Button
+    Friend WithEvents FpSpread1 As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents FpSpread1_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents TabControl1 As System.Windows.Forms.TabControl
+    Friend WithEvents TabPage1 As System.Windows.Forms.TabPage
+    Friend WithEvents TabPage2 As System.Windows.Forms.TabPage
+    Friend WithEvents PeriodCombo As System.Windows.Forms.ComboBox
+    Friend WithEvents A1NumMaintMethodCombo As System.Windows.Forms.ComboBox
+    Friend WithEvents Label21 As System.Windows.Forms.Label
+    Friend WithEvents TextBox15 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox16 As System.Windows.Forms.TextBox
+    Friend WithEvents Label17 As System.Windows.Forms.Label
+    Friend WithEvents Label18 As System.Windows.Forms.Label
+    Friend WithEvents Button1 As System.Windows.Forms.Button
+    Friend WithEvents GroupBoxA1 As System.Windows.Forms.GroupBox
+    Friend WithEvents NCUnitCostTxt1 As System.Windows.Forms.TextBox
+    Friend WithEvents NCUnitCostLbl1 As System.Windows.Forms.Label
+    Friend WithEvents NoNCRadio1 As System.Windows.Forms.RadioButton
+    Friend WithEvents YesNCRadio1 As System.Windows.Forms.RadioButton
+    Friend WithEvents Label20 As System.Windows.Forms.Label
+    Friend WithEvents SavageTxt1 As System.Windows.Forms.TextBox
+    Friend WithEvents Label16 As System.Windows.Forms.Label
+    Friend WithEvents TabControlAlternative As System.Windows.Forms.TabControl
+    Friend WithEvents TabPage6 As System.Windows.Forms.TabPage
+    Friend WithEvents TabPage7 As System.Windows.Forms.TabPage
+    Friend WithEvents GroupBoxA2 As System.Windows.Forms.GroupBox
+    Friend WithEvents NCUnitCostTxt2 As System.Windows.Forms.TextBox
+    Friend WithEvents NCUnitCostLbl2 As System.Windows.Forms.Label
+    Friend WithEvents NoNCRadio2 As System.Windows.Forms.RadioButton
+    Friend WithEvents YesNCRadio2 As System.Windows.Forms.RadioButton
+    Friend WithEvents Label25 As System.Windows.Forms.Label
+    Friend WithEvents SavageTxt2 As System.Windows.Forms.TextBox
+    Friend WithEvents Label27 As System.Windows.Forms.Label
+    Friend WithEvents TabPage8 As System.Windows.Forms.TabPage
+    Friend WithEvents GroupBoxA3 As System.Windows.Forms.GroupBox
+    Friend WithEvents NCUnitCostTxt3 As System.Windows.Forms.TextBox
+    Friend WithEvents NCUnitCostLbl3 As System.Windows.Forms.Label
+    Friend WithEvents NoNCRadio3 As System.Windows.Forms.RadioButton
+    Friend WithEvents YesNCRadio3 As System.Windows.Forms.RadioButton
+    Friend WithEvents Label33 As System.Windows.Forms.Label
+    Friend WithEvents SavageTxt3 As System.Windows.Forms.TextBox
+End Class
