@@ -213,7 +213,7 @@ Partial Public Class MechanisticDesign
                         IWM(1) = EvalPoints(evalcount).x
                         IWN(1) = EvalPoints(evalcount).y
                         'CALL TO WEALEA VS
-                        WES5FRONT(qq, nlay, modulus(1), posrat(1), thick(1), NLoads, x(1), y(1), zload(1), press(1), 1, IWZ(1), IWM(1), IWN(1), Stress(1), RESP(1, 1))
+                        WES5FRONT(qq, nlay, modulus, posrat, thick, NLoads, x, y, zload, press, 1, IWZ, IWM, IWN, Stress, RESP)
 
                         With CalcResponses(index)
                             .Season = season

@@ -63,28 +63,8 @@ Partial Public Class MechanisticDesign
     Public OverlayRecommended As Boolean
     Public ACDamageOver100 As Boolean
 
-    ''' <summary>
-    ''' Every argument is ByRef, so the DLL gets an address for each one. Integer and Single are
-    ''' both 32-bit here, and their order and types must match the DLL export exactly; if any of
-    ''' them changes, the routine reads the wrong bytes.
-    ''' </summary>
-    Declare Sub WES5FRONT Lib "EVERSERS.DLL" Alias "WES5FRONT" ( _
-    ByRef intUnit As Integer, _
-    ByRef nl As Integer, _
-    ByRef el As Single, _
-    ByRef vl As Single, _
-    ByRef hl As Single, _
-    ByRef np As Integer, _
-    ByRef xp As Single, _
-    ByRef yp As Single, _
-    ByRef rp As Single, _
-    ByRef pp As Single, _
-    ByRef ne As Integer, _
-    ByRef le As Integer, _
-    ByRef xe As Single, _
-    ByRef ye As Single, _
-    ByRef ze As Single, _
-    ByRef re As Single)
+    ' The layered-elastic routine WES5FRONT (stubs/EVERSERS) takes the arrays themselves, indexed
+    ' from 1, and writes only RESP(1, 1..18).
 
 
     ''' <summary>

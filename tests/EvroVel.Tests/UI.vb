@@ -1,0 +1,110 @@
+Imports System.Reflection
+Imports System.Threading
+
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+''' <summary>
+''' Runs the program's forms on one UI thread, as the program does, and answers the modal dialogs
+''' that its jobs show: message boxes are recorded and answered with the next queued button
+''' ("Yes", "No", "OK", "Cancel"; OK or Yes when none is queued), file dialogs take the next
+''' queued path, and other modal windows are recorded and closed.
+''' </summary>
+Public Module UI
+
+    Public ReadOnly Messages As New List(Of String)
+    Public ReadOnly Answers As New Queue(Of String)
+    ' The names of the child windows that the main window opened at start.
+    Public ReadOnly StartTitles As New List(Of String)
+    Private Context As SynchronizationContext
+    Private Ticker As System.Windows.Forms.Timer
+
+    Private Sub Start()
+        If Context IsNot Nothing Then Exit Sub
+        Dim ready As New ManualResetEvent(False)
+        Dim thread As New Thread(Sub()
+                                     Context = New WindowsFormsSynchronizationContext()
+                                     SynchronizationContext.SetSynchronizationContext(Context)
+                                     Ticker = New System.Windows.Forms.Timer With {.Interval = 150}
+                                     AddHandler Ticker.Tick, AddressOf AnswerDialogs
+                                     Ticker.Start()
+                                     ready.Set()
+                                     Application.Run()
+                                 End Sub)
+        thread.SetApartmentState(ApartmentState.STA)
+        thread.IsBackground = True
+        thread.Start()
+        ready.WaitOne()
+    End Sub
+
+    ''' <summary>Runs the action on the UI thread and waits for it; its exception comes back here.</summary>
+    Public Sub Run(ByVal action As Action)
+        Start()
+        Dim failure As Exception = Nothing
+        Context.Send(Sub()
+                         Try
+                             action()
+                         Catch ex As Exception
+                             failure = ex
+                         End Try
+                     End Sub, Nothing)
+        If failure IsNot Nothing Then Throw New Exception("On the UI thread: " & failure.Message, failure)
+    End Sub
+
+    Public Function Run(Of T)(ByVal f As Func(Of T)) As T
+        Dim result As T
+        Run(Sub() result = f())
+        Return result
+    End Function
+
+    ''' <summary>The program's main window, shown once, with every child window of an earlier test gone.</summary>
+    Public Function MainWindow() As EvroVel.Main
+        Return Run(Function()
+                       Dim m As EvroVel.Main = EvroVel.My.MyProject.Forms.Main
+                       If Not m.Visible Then
+                           m.Show()
+                           StartTitles.AddRange(m.MdiChildren.Select(Function(f) f.Name))
+                       End If
+                       For Each child As Form In m.MdiChildren
+                           child.Dispose()
+                       Next
+                       Application.DoEvents()
+                       Messages.Clear()
+                       Answers.Clear()
+                       Return m
+                   End Function)
+    End Function
+
+    ''' <summary>The open child windows of the main window whose title starts with the text.</summary>
+    Public Function Child(Of T As Form)(ByVal titleStart As String) As T
+        Return Run(Function() EvroVel.My.MyProject.Forms.Main.MdiChildren.OfType(Of T)().LastOrDefault(Function(f) f.Text.StartsWith(titleStart)))
+    End Function
+
+    Private Sub AnswerDialogs(ByVal sender As Object, ByVal e As EventArgs)
+        For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
+            If Not f.Visible OrElse Not f.Modal Then Continue For
+            Dim kind As String = f.GetType().Name
+            If kind = "MessageBoxForm" Then
+                Dim text As String = CStr(f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f))
+                Messages.Add(text)
+                Dim buttons As Button() = f.GetType().GetField("buttons", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f)
+                Dim wanted As String = If(Answers.Count > 0 AndAlso Not Answers.Peek().Contains("\"), Answers.Dequeue(), "")
+                Dim pick As Button = buttons.FirstOrDefault(Function(b) b IsNot Nothing AndAlso b.Text.Replace("&", "") = wanted)
+                If pick Is Nothing Then pick = buttons.FirstOrDefault(Function(b) b IsNot Nothing AndAlso (b.Text.Replace("&", "") = "OK" OrElse b.Text.Replace("&", "") = "Yes"))
+                pick.PerformClick()
+            ElseIf kind = "DialogForm" Then
+                Dim owner As Object = f.GetType().GetField("owner", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f)
+                Dim field = Function(name As String) owner.GetType().BaseType.GetField(name, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(owner)
+                If Answers.Count > 0 AndAlso Answers.Peek().Contains("\") Then
+                    CType(field("fileNameComboBox"), ComboBox).Text = Answers.Dequeue()
+                    CType(field("openSaveButton"), Button).PerformClick()
+                Else
+                    CType(field("cancelButton"), Button).PerformClick()
+                End If
+            Else
+                Messages.Add(f.Text)
+                f.Close()
+            End If
+        Next
+    End Sub
+
+End Module
