@@ -13,27 +13,22 @@ Namespace FarPoint.Win.Spread
         Inherits EventArgs
         Public ReadOnly Property Row As Integer
         Public ReadOnly Property Column As Integer
-        Public Sub New(row As Integer, column As Integer)
+        Friend Sub New(row As Integer, column As Integer)
             Me.Row = row : Me.Column = column
         End Sub
     End Class
 
     Public Class SelectionChangedEventArgs
         Inherits EventArgs
+        ''' <summary>The control itself; callers read View.Sheets(0).GetSelection(0).</summary>
         Public ReadOnly Property View As FpSpread
-        Public ReadOnly Property Range As CellRange
-        Public Sub New(view As FpSpread, range As CellRange)
-            Me.View = view : Me.Range = range
+        Friend Sub New(view As FpSpread)
+            Me.View = view
         End Sub
     End Class
 
     Public Class EditorNotifyEventArgs
         Inherits EventArgs
-        Public ReadOnly Property Row As Integer
-        Public ReadOnly Property Column As Integer
-        Public Sub New(row As Integer, column As Integer)
-            Me.Row = row : Me.Column = column
-        End Sub
     End Class
 
     Public Class FpSpread
@@ -114,7 +109,7 @@ Namespace FarPoint.Win.Spread
         ''' <summary>Writes all sheets in the stand-in's XML; the caller closes the stream.</summary>
         Public Function Save(stream As Stream, dataOnly As Boolean) As Boolean
             EndEdit(True)
-            SpreadXml.WriteSpread(Sheets, mActive).Save(stream)
+            SpreadXml.WriteSpread(Sheets.list, mActive).Save(stream)
             stream.Flush()
             Return True
         End Function
@@ -139,7 +134,7 @@ Namespace FarPoint.Win.Spread
         Public Function SaveExcel(stream As Stream, flags As FarPoint.Excel.ExcelSaveFlags) As Boolean
             EndEdit(True)
             Dim wb As New NPOI.HSSF.UserModel.HSSFWorkbook
-            For Each sh In Sheets
+            For Each sh In Sheets.list
                 Dim xs = wb.CreateSheet(sh.SheetName), used = sh.UsedSize()
                 For r = 0 To used.Height - 1
                     Dim xr = xs.CreateRow(r)
@@ -365,7 +360,7 @@ Namespace FarPoint.Win.Spread
                 If i >= 0 AndAlso i < mo.Items.Length Then
                     Dim cs = s.CellStore(r, c)
                     cs.Value = i : cs.Text = Nothing : Invalidate()
-                    RaiseEvent ButtonClicked(Me, New EditorNotifyEventArgs(r, c))
+                    RaiseEvent ButtonClicked(Me, New EditorNotifyEventArgs())
                 End If
             End If
         End Sub
@@ -415,7 +410,7 @@ Namespace FarPoint.Win.Spread
             If s.ActiveCol < s.LeftCol Then s.LeftCol = s.ActiveCol
             While s.ActiveCol >= LastVisible(False) AndAlso s.LeftCol < s.ActiveCol : s.LeftCol += 1 : End While
             Invalidate()
-            RaiseEvent SelectionChanged(Me, New SelectionChangedEventArgs(Me, range))
+            RaiseEvent SelectionChanged(Me, New SelectionChangedEventArgs(Me))
         End Sub
 
         Private Sub MoveActive(dr As Integer, dc As Integer)
@@ -477,7 +472,7 @@ Namespace FarPoint.Win.Spread
             editing = True
             Editor.Visible = True : Editor.Focus()
             Editor.SelectionStart = Editor.TextLength
-            If typed IsNot Nothing Then WriteEditor(False) : RaiseEvent EditChange(Me, New EditorNotifyEventArgs(editRow, editCol))
+            If typed IsNot Nothing Then WriteEditor(False) : RaiseEvent EditChange(Me, New EditorNotifyEventArgs())
             Return True
         End Function
 
@@ -514,7 +509,7 @@ Namespace FarPoint.Win.Spread
         Private Sub Editor_TextChanged(sender As Object, e As EventArgs) Handles Editor.TextChanged
             If quiet OrElse Not editing Then Return
             WriteEditor(False)
-            RaiseEvent EditChange(Me, New EditorNotifyEventArgs(editRow, editCol))
+            RaiseEvent EditChange(Me, New EditorNotifyEventArgs())
         End Sub
 
         Private Sub Editor_KeyDown(sender As Object, e As KeyEventArgs) Handles Editor.KeyDown
@@ -663,11 +658,8 @@ Namespace FarPoint.Win.Spread
 
         Private Sub Side(g As Graphics, sd As ComplexBorderSide, x1 As Integer, y1 As Integer, x2 As Integer, y2 As Integer, dx As Integer, dy As Integer)
             If sd Is Nothing OrElse sd.Style = ComplexBorderSideStyle.None Then Return
-            Dim w = If(sd.Style = ComplexBorderSideStyle.ThickLine, 3, If(sd.Style = ComplexBorderSideStyle.MediumLine, 2, 1))
-            Using pen As New Pen(sd.Color, w)
-                g.DrawLine(pen, x1, y1, x2, y2)
-                If sd.Style = ComplexBorderSideStyle.DoubleLine Then g.DrawLine(pen, x1 + 2 * dx, y1 + 2 * dy, x2 + 2 * dx, y2 + 2 * dy)
-            End Using
+            g.DrawLine(Pens.Black, x1, y1, x2, y2)
+            g.DrawLine(Pens.Black, x1 + 2 * dx, y1 + 2 * dy, x2 + 2 * dx, y2 + 2 * dy)
         End Sub
     End Module
 

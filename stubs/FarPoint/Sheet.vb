@@ -15,14 +15,9 @@ Namespace FarPoint.Win
 
     Public Class LineBorder
         Implements IBorder
-        Public Property Color As Color
-        Public Property Thickness As Integer = 1
-        Public Property Left As Boolean = True
-        Public Property Top As Boolean = True
-        Public Property Right As Boolean = True
-        Public Property Bottom As Boolean = True
+        Friend ReadOnly Color As Color, Thickness As Integer, Left, Top, Right, Bottom As Boolean
         Public Sub New(color As Color)
-            Me.Color = color
+            Me.New(color, 1, True, True, True, True)
         End Sub
         Public Sub New(color As Color, thickness As Integer, left As Boolean, top As Boolean, right As Boolean, bottom As Boolean)
             Me.Color = color : Me.Thickness = thickness
@@ -32,15 +27,11 @@ Namespace FarPoint.Win
 
     Public Enum ComplexBorderSideStyle
         None = 0
-        ThinLine = 1
-        MediumLine = 2
-        ThickLine = 3
-        DoubleLine = 6
+        DoubleLine = 1
     End Enum
 
     Public Class ComplexBorderSide
-        Public Property Style As ComplexBorderSideStyle
-        Public Property Color As Color = Color.Black
+        Friend ReadOnly Style As ComplexBorderSideStyle
         Public Sub New(style As ComplexBorderSideStyle)
             Me.Style = style
         End Sub
@@ -48,10 +39,7 @@ Namespace FarPoint.Win
 
     Public Class ComplexBorder
         Implements IBorder
-        Public Property Left As ComplexBorderSide
-        Public Property Top As ComplexBorderSide
-        Public Property Right As ComplexBorderSide
-        Public Property Bottom As ComplexBorderSide
+        Friend ReadOnly Left, Top, Right, Bottom As ComplexBorderSide
         Public Sub New(side As ComplexBorderSide)
             Me.New(side, side, side, side)
         End Sub
@@ -222,7 +210,7 @@ Namespace FarPoint.Win.Spread
                 Return items.Count
             End Get
         End Property
-        Public Sub Add(chart As SpreadChart)
+        Friend Sub Add(chart As SpreadChart)
             items.Add(chart)
         End Sub
         Public Sub Remove(chart As SpreadChart)
@@ -271,7 +259,7 @@ Namespace FarPoint.Win.Spread
         Friend ActiveRow, ActiveCol, TopRow, LeftCol As Integer
         Friend Selection As CellRange
         Private mName As String = "Sheet1"
-        Private mRowHeader, mColumnFooter As SheetArea
+        Private mRowHeader, mColumnFooter As SheetArea, mCharts As SpreadChartCollection
 
         Public Sub New()
             Reset()
@@ -283,7 +271,7 @@ Namespace FarPoint.Win.Spread
             RowCount = 500 : ColumnCount = 500
             ColumnHeaderRowCount = 1 : RowHeaderColumnCount = 1
             ActiveRow = 0 : ActiveCol = 0 : TopRow = 0 : LeftCol = 0 : Selection = Nothing
-            PrintInfo = New PrintInfo : Charts = New SpreadChartCollection
+            PrintInfo = New PrintInfo : mCharts = New SpreadChartCollection
             Changed()
         End Sub
 
@@ -335,7 +323,11 @@ Namespace FarPoint.Win.Spread
         Public Property RowHeaderColumnCount As Integer
         Public Property ReferenceStyle As ReferenceStyle
         Public Property PrintInfo As PrintInfo
-        Public Property Charts As SpreadChartCollection
+        Public ReadOnly Property Charts As SpreadChartCollection
+            Get
+                Return mCharts
+            End Get
+        End Property
 
         Public ReadOnly Property Cells As New Cells(Me)
         Public ReadOnly Property Rows As New Rows(Me)
@@ -358,18 +350,6 @@ Namespace FarPoint.Win.Spread
         Public ReadOnly Property ActiveCell As Cell
             Get
                 Return New Cell(Me, ActiveRow, ActiveCol)
-            End Get
-        End Property
-
-        Public ReadOnly Property ActiveRowIndex As Integer
-            Get
-                Return ActiveRow
-            End Get
-        End Property
-
-        Public ReadOnly Property ActiveColumnIndex As Integer
-            Get
-                Return ActiveCol
             End Get
         End Property
 
@@ -503,7 +483,7 @@ Namespace FarPoint.Win.Spread
                 AndAlso Not Double.IsNaN(d) AndAlso Not Double.IsInfinity(d)
         End Function
 
-        ''' <summary>Sets a cell from text: numbers (and dates in general cells) become typed values.</summary>
+        ''' <summary>Sets a cell from text: numbers (and dates written as dates, in general cells) become typed values.</summary>
         Friend Sub SetText(r As Integer, c As Integer, t As String)
             If String.IsNullOrEmpty(t) Then SetValue(r, c, Nothing) : Return
             Dim ct = Style(r, c).CellType, st = CellStore(r, c), d As Double, dt As Date
@@ -515,14 +495,21 @@ Namespace FarPoint.Win.Spread
                 st.Value = If(ParseNumber(t, d), CObj(d), t)
             ElseIf ParseNumber(t, d) Then
                 st.Value = d : st.Text = t
-            ElseIf t.IndexOfAny("/-.:".ToCharArray()) >= 0 AndAlso t.Any(AddressOf Char.IsDigit) AndAlso
-                   Date.TryParse(t, CultureInfo.CurrentCulture, DateTimeStyles.None, dt) Then
+            ElseIf Date.TryParseExact(t.Trim(), DatePatterns, CultureInfo.CurrentCulture, DateTimeStyles.AllowWhiteSpaces, dt) Then
                 st.Value = dt : st.Text = t
             Else
                 st.Value = t
             End If
             Changed()
         End Sub
+
+        ''' <summary>Short date and general date-time patterns of the current culture (how dates are written as text).</summary>
+        Private Shared ReadOnly Property DatePatterns As String()
+            Get
+                Dim f = CultureInfo.CurrentCulture.DateTimeFormat
+                Return f.GetAllDateTimePatterns("d"c).Concat(f.GetAllDateTimePatterns("G"c)).ToArray()
+            End Get
+        End Property
 
         Friend Sub InsertRow(i As Integer)
             i = Math.Max(0, Math.Min(i, RowCount))
@@ -703,15 +690,6 @@ Namespace FarPoint.Win.Spread
             End Set
         End Property
 
-        Public Property Font As Font
-            Get
-                Return s.Style(r, c).Font
-            End Get
-            Set(v As Font)
-                W().Font = v
-            End Set
-        End Property
-
         Public Property Border As IBorder
             Get
                 Return s.Style(r, c).Border
@@ -779,27 +757,60 @@ Namespace FarPoint.Win.Spread
         End Property
     End Class
 
-    ''' <summary>Formatting shared by rows and columns (index -1 = the sheet's default row or column).</summary>
-    Public MustInherit Class RowColumnBase
-        Friend ReadOnly s As SheetView
-        Private ReadOnly isRow As Boolean
+    Public Class Row
+        Private ReadOnly s As SheetView
         Public ReadOnly Property Index As Integer
-        Friend Sub New(sheet As SheetView, index As Integer, isRow As Boolean)
-            s = sheet : Me.Index = index : Me.isRow = isRow
+        Friend Sub New(sheet As SheetView, index As Integer)
+            s = sheet : Me.Index = index
+        End Sub
+        Public Property Height As Single
+            Get
+                Return s.LineSize(True, Index)
+            End Get
+            Set(v As Single)
+                s.LineStore(True, Index).Size = v : s.Changed()
+            End Set
+        End Property
+        Public Property Locked As Boolean
+            Get
+                Return If(s.LineStore(True, Index, False), New Store).Locked.GetValueOrDefault()
+            End Get
+            Set(v As Boolean)
+                s.LineStore(True, Index).Locked = v
+            End Set
+        End Property
+        ''' <summary>Inserts a blank row before this one.</summary>
+        Public Sub Add()
+            s.InsertRow(Index)
+        End Sub
+        ''' <summary>Deletes this row; later rows move up.</summary>
+        Public Sub Remove()
+            s.RemoveRow(Index)
+        End Sub
+        Public Function GetPreferredHeight() As Single
+            Return s.PreferredHeight(Index)
+        End Function
+    End Class
+
+    Public Class Column
+        Private ReadOnly s As SheetView
+        Public ReadOnly Property Index As Integer
+        Friend Sub New(sheet As SheetView, index As Integer)
+            s = sheet : Me.Index = index
         End Sub
 
-        Friend Function R() As Store
-            Return If(s.LineStore(isRow, Index, False), New Store)
+        Private Function R() As Store
+            Return If(s.LineStore(False, Index, False), New Store)
         End Function
 
-        Friend Function W() As Store
+        Private Function W() As Store
             s.Changed()
-            Return s.LineStore(isRow, Index)
+            Return s.LineStore(False, Index)
         End Function
 
-        Protected Property Size As Single
+        Public Property Width As Single
             Get
-                Return s.LineSize(isRow, Index)
+                Return s.LineSize(False, Index)
             End Get
             Set(v As Single)
                 W().Size = v
@@ -842,15 +853,6 @@ Namespace FarPoint.Win.Spread
             End Set
         End Property
 
-        Public Property ForeColor As Color
-            Get
-                Return R().ForeColor
-            End Get
-            Set(v As Color)
-                W().ForeColor = v
-            End Set
-        End Property
-
         Public Property Font As Font
             Get
                 Return R().Font
@@ -869,55 +871,6 @@ Namespace FarPoint.Win.Spread
             End Set
         End Property
 
-        Public Property CellType As BaseCellType
-            Get
-                Return R().CellType
-            End Get
-            Set(v As BaseCellType)
-                W().CellType = v
-            End Set
-        End Property
-    End Class
-
-    Public Class Row
-        Inherits RowColumnBase
-        Friend Sub New(sheet As SheetView, index As Integer)
-            MyBase.New(sheet, index, True)
-        End Sub
-        Public Property Height As Single
-            Get
-                Return Size
-            End Get
-            Set(v As Single)
-                Size = v
-            End Set
-        End Property
-        ''' <summary>Inserts a blank row before this one.</summary>
-        Public Sub Add()
-            s.InsertRow(Index)
-        End Sub
-        ''' <summary>Deletes this row; later rows move up.</summary>
-        Public Sub Remove()
-            s.RemoveRow(Index)
-        End Sub
-        Public Function GetPreferredHeight() As Single
-            Return s.PreferredHeight(Index)
-        End Function
-    End Class
-
-    Public Class Column
-        Inherits RowColumnBase
-        Friend Sub New(sheet As SheetView, index As Integer)
-            MyBase.New(sheet, index, False)
-        End Sub
-        Public Property Width As Single
-            Get
-                Return Size
-            End Get
-            Set(v As Single)
-                Size = v
-            End Set
-        End Property
         Public Function GetPreferredWidth() As Single
             Return s.PreferredWidth(Index)
         End Function
@@ -941,11 +894,6 @@ Namespace FarPoint.Win.Spread
                 Return New Row(s, -1)
             End Get
         End Property
-        Public ReadOnly Property Count As Integer
-            Get
-                Return s.RowCount
-            End Get
-        End Property
     End Class
 
     Public Class Columns
@@ -966,16 +914,10 @@ Namespace FarPoint.Win.Spread
                 Return New Column(s, -1)
             End Get
         End Property
-        Public ReadOnly Property Count As Integer
-            Get
-                Return s.ColumnCount
-            End Get
-        End Property
     End Class
 
     Public Class SheetViewCollection
-        Implements IEnumerable(Of SheetView)
-        Private ReadOnly list As New List(Of SheetView)
+        Friend ReadOnly list As New List(Of SheetView)
         Private ReadOnly owner As FpSpread
         Friend Sub New(owner As FpSpread)
             Me.owner = owner
@@ -1011,7 +953,7 @@ Namespace FarPoint.Win.Spread
             End Get
         End Property
 
-        Public Function IndexOf(sheet As SheetView) As Integer
+        Friend Function IndexOf(sheet As SheetView) As Integer
             Return list.IndexOf(sheet)
         End Function
 
@@ -1023,7 +965,7 @@ Namespace FarPoint.Win.Spread
             For Each s In sheets : Add(s) : Next
         End Sub
 
-        Public Sub Insert(index As Integer, sheet As SheetView)
+        Friend Sub Insert(index As Integer, sheet As SheetView)
             list.Insert(index, sheet)
             sheet.Owner = owner
             owner.SheetsChanged(Nothing)
@@ -1036,11 +978,7 @@ Namespace FarPoint.Win.Spread
             owner.SheetsChanged(active)
         End Sub
 
-        Public Sub Remove(sheet As SheetView)
-            If list.Contains(sheet) Then RemoveAt(list.IndexOf(sheet))
-        End Sub
-
-        Public Sub Clear()
+        Friend Sub Clear()
             For Each s In list : s.Owner = Nothing : Next
             list.Clear()
             owner.SheetsChanged(Nothing)
@@ -1054,15 +992,17 @@ Namespace FarPoint.Win.Spread
             owner.SheetsChanged(active)
         End Sub
 
-        Public Function GetEnumerator() As IEnumerator(Of SheetView) Implements IEnumerable(Of SheetView).GetEnumerator
-            Return list.GetEnumerator()
-        End Function
-        Private Function GetEnumerator1() As IEnumerator Implements IEnumerable.GetEnumerator
-            Return list.GetEnumerator()
-        End Function
     End Class
 
-    ''' <summary>The stand-in's file format: Spread / Sheet / DefaultRow, DefaultColumn, Column, Row / Cell.</summary>
+    ' The stand-in's file format (Save/Open; the Serializer wraps one Sheet in an element of the given name):
+    '   <Spread activeSheet="i">
+    '     <Sheet name rowCount columnCount columnHeaderRowCount rowHeaderColumnCount>
+    '       <DefaultRow height/> <DefaultColumn width/> <Column index width .../>
+    '       <Row index height ...> <Cell column type value text .../> </Row>
+    ' type is a TypeCode name (String when left out; Double, Single, Int32, DateTime as ISO 8601, Boolean, ...), value is
+    ' invariant text, text is the text typed into a general cell. Rows, columns and cells may carry foreColor, backColor
+    ' (color name or #AARRGGBB), font, align, valign, locked, rowSpan, columnSpan, resizable, and child elements
+    ' NumberCellType, MultiOptionCellType (Item children), GeneralCellType, LineBorder or ComplexBorder.
     Friend Module SpreadXml
         Private ReadOnly Inv As CultureInfo = CultureInfo.InvariantCulture
 

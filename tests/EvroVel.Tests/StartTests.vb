@@ -3,7 +3,7 @@ Public Class StartTests
     <Fact>
     Public Sub StartShowsOpeningAndReadsTheDefaultTireLoad()
         Dim m = MainWindow()
-        Assert.Equal(EvroVel.gSoftwareVersion, Run(Function() m.Text))
+        Assert.Equal(EvroVel.gSoftwareVersion, StartText)
         Assert.True(Run(Function() m.IsMdiContainer))
         Assert.Contains("Opening", StartTitles)
         ' The Opening window is shown at start and read the first tire row of Data\TireLoadLookup.xml.

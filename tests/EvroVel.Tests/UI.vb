@@ -15,6 +15,7 @@ Public Module UI
     Public ReadOnly Answers As New Queue(Of String)
     ' The names of the child windows that the main window opened at start.
     Public ReadOnly StartTitles As New List(Of String)
+    Public StartText As String
     Private Context As SynchronizationContext
     Private Ticker As System.Windows.Forms.Timer
 
@@ -63,6 +64,7 @@ Public Module UI
                        If Not m.Visible Then
                            m.Show()
                            StartTitles.AddRange(m.MdiChildren.Select(Function(f) f.Name))
+                           StartText = m.Text
                        End If
                        For Each child As Form In m.MdiChildren
                            child.Dispose()
@@ -79,6 +81,35 @@ Public Module UI
         Return Run(Function() EvroVel.My.MyProject.Forms.Main.MdiChildren.OfType(Of T)().LastOrDefault(Function(f) f.Text.StartsWith(titleStart)))
     End Function
 
+    ''' <summary>A folder of its own for each test's project files.</summary>
+    Public Function TempFolder() As String
+        Dim folder As String = IO.Path.Combine(IO.Path.GetTempPath(), "evrovel-" & Guid.NewGuid().ToString("N"))
+        IO.Directory.CreateDirectory(folder)
+        Return folder
+    End Function
+
+    ''' <summary>
+    ''' Creates a project as a user does: File > New Project, Project Info filled in, saved through
+    ''' the save dialog to a new file. Returns the workbook window.
+    ''' </summary>
+    Public Function NewProject(ByVal name As String, Optional ByVal overlay As Boolean = False) As EvroVel.TotalResults
+        Dim m = MainWindow()
+        Dim path As String = IO.Path.Combine(TempFolder(), name & ".xml")
+        Run(Sub()
+                m.CreateNewProject()
+                Dim info = m.MdiChildren.OfType(Of EvroVel.BasicProjectData)().Last()
+                info.ProjectNameTxt.Text = name
+                info.ProjectNumberTxt.Text = "P-100"
+                info.DesignerTxt.Text = "Tester"
+                info.LanesComboBox.Text = "2"
+                info.DesignPeriodTxt.Text = "20"
+                If overlay Then info.OverlayRadio.Checked = True Else info.NewDesignRadio.Checked = True
+                Answers.Enqueue(path)
+                info.SaveData()
+            End Sub)
+        Return Child(Of EvroVel.TotalResults)("Workbook")
+    End Function
+
     Private Sub AnswerDialogs(ByVal sender As Object, ByVal e As EventArgs)
         For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
             If Not f.Visible OrElse Not f.Modal Then Continue For
@@ -87,14 +118,14 @@ Public Module UI
                 Dim text As String = CStr(f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f))
                 Messages.Add(text)
                 Dim buttons As Button() = f.GetType().GetField("buttons", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f)
-                Dim wanted As String = If(Answers.Count > 0 AndAlso Not Answers.Peek().Contains("\"), Answers.Dequeue(), "")
+                Dim wanted As String = If(Answers.Count > 0 AndAlso Not IO.Path.IsPathRooted(Answers.Peek()), Answers.Dequeue(), "")
                 Dim pick As Button = buttons.FirstOrDefault(Function(b) b IsNot Nothing AndAlso b.Text.Replace("&", "") = wanted)
                 If pick Is Nothing Then pick = buttons.FirstOrDefault(Function(b) b IsNot Nothing AndAlso (b.Text.Replace("&", "") = "OK" OrElse b.Text.Replace("&", "") = "Yes"))
                 pick.PerformClick()
             ElseIf kind = "DialogForm" Then
                 Dim owner As Object = f.GetType().GetField("owner", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f)
                 Dim field = Function(name As String) owner.GetType().BaseType.GetField(name, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(owner)
-                If Answers.Count > 0 AndAlso Answers.Peek().Contains("\") Then
+                If Answers.Count > 0 AndAlso IO.Path.IsPathRooted(Answers.Peek()) Then
                     CType(field("fileNameComboBox"), ComboBox).Text = Answers.Dequeue()
                     CType(field("openSaveButton"), Button).PerformClick()
                 Else
