@@ -4,31 +4,38 @@
 Public Class WelcomeForm
     Inherits System.Windows.Forms.Form
 
-    Friend WithEvents PhotoBox As System.Windows.Forms.PictureBox
-    Friend WithEvents VersionLabel As System.Windows.Forms.Label
-
     Public Sub New()
-        Me.PhotoBox = New System.Windows.Forms.PictureBox
-        Me.VersionLabel = New System.Windows.Forms.Label
-        Me.PhotoBox.Dock = System.Windows.Forms.DockStyle.Fill
-        Me.PhotoBox.Image = My.Resources.AKFPD_Opening_Photo_2019_DOT_PF_Blue_LowerCaps
-        Me.PhotoBox.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
-        Me.VersionLabel.Dock = System.Windows.Forms.DockStyle.Bottom
-        Me.VersionLabel.Height = 40
-        Me.VersionLabel.Text = gSoftwareVersion
-        Me.VersionLabel.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
-        Me.Controls.Add(Me.PhotoBox)
-        Me.Controls.Add(Me.VersionLabel)
         Me.ClientSize = New System.Drawing.Size(500, 340)
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.None
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.ShowInTaskbar = False
+        Me.TopMost = True
         Me.Name = "WelcomeForm"
+        Me.Text = gSoftwareVersion
     End Sub
 
-    ' Drawn at once, since Main blocks its thread while the splash is up.
-    Private Sub WelcomeForm_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Shown
-        Me.Refresh()
+    Private Sub DrawSplash(ByVal g As Graphics)
+        g.DrawImage(My.Resources.AKFPD_Opening_Photo_2019_DOT_PF_Blue_LowerCaps, 0, 0, ClientSize.Width, ClientSize.Height - 40)
+        TextRenderer.DrawText(g, gSoftwareVersion, Font, New Rectangle(0, ClientSize.Height - 40, ClientSize.Width, 40), ForeColor,
+                              TextFormatFlags.HorizontalCenter Or TextFormatFlags.VerticalCenter)
+    End Sub
+
+    Private Sub WelcomeForm_Paint(ByVal sender As Object, ByVal e As PaintEventArgs) Handles Me.Paint
+        DrawSplash(e.Graphics)
+    End Sub
+
+    ' Drawn at once once it is on screen, since Main blocks its thread while the splash is up.
+    Protected Overrides Sub SetVisibleCore(ByVal value As Boolean)
+        MyBase.SetVisibleCore(value)
+        If Not value Then Exit Sub
+        For i As Integer = 1 To 5
+            Application.DoEvents()
+            System.Threading.Thread.Sleep(20)
+        Next
+        Using g As Graphics = Me.CreateGraphics()
+            DrawSplash(g)
+        End Using
+        Application.DoEvents()
     End Sub
 
 End Class
