@@ -193,6 +193,16 @@ Partial Public Class ExcessFineDesign
             unitsFlag = True
         End If
         unitsConvert()
+        FormLoaded = True
+    End Sub
+
+    ''' <summary>
+    ''' Clicking either unit option changes this one, so the conversion runs once per switch. Before
+    ''' the form is loaded the units are set by whoever fills the form, and Load then sets the
+    ''' labels.
+    ''' </summary>
+    Private Sub _unitsOption_1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles _unitsOption_1.CheckedChanged
+        If FormLoaded Then unitsConvert()
     End Sub
     ''' <summary>
     ''' Switches labels to the selected units. Thicknesses and Marshall stability are converted only

@@ -284,4 +284,13 @@ Partial Public Class ExcessFineDesign
         Close()
     End Sub
 
+    ''' <summary>
+    ''' Closes this form and goes back to the ESAL form, whose next step returns here.
+    ''' </summary>
+    Private Sub cmdBackTraffic_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdBackTraffic.Click
+        LoadedAlready = False
+        Close()
+        Main.OpenESALForm()
+    End Sub
+
 End Class

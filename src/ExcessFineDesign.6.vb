@@ -307,4 +307,63 @@ Partial Public Class ExcessFineDesign
         If _thick_6.Text <> "" Then : LayerInterval() : Pmax(6) : Else : _Depth_6.Text = "" : End If
     End Sub
 
+    ''' <summary>
+    ''' Typing a fines value checks it against the maximum allowed at the top of its layer.
+    ''' </summary>
+    Private Sub _p200_0_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles _p200_0.TextChanged
+        If _p200_0.Text <> "" Then Pmax(0)
+    End Sub
+
+    Private Sub _p200_1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles _p200_1.TextChanged
+        If _p200_1.Text <> "" Then Pmax(1)
+    End Sub
+
+    Private Sub _p200_2_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles _p200_2.TextChanged
+        If _p200_2.Text <> "" Then Pmax(2)
+    End Sub
+
+    Private Sub _p200_3_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles _p200_3.TextChanged
+        If _p200_3.Text <> "" Then Pmax(3)
+    End Sub
+
+    Private Sub _p200_4_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles _p200_4.TextChanged
+        If _p200_4.Text <> "" Then Pmax(4)
+    End Sub
+
+    Private Sub _p200_5_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles _p200_5.TextChanged
+        If _p200_5.Text <> "" Then Pmax(5)
+    End Sub
+
+    Private Sub _p200_6_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles _p200_6.TextChanged
+        If _p200_6.Text <> "" Then Pmax(6)
+    End Sub
+
+    ''' <summary>
+    ''' Shows the rows of the chosen number of layers, as Base_Table does for the design rows. The
+    ''' boxes of the hidden rows are emptied, since Deflection reads every box down to the first
+    ''' empty one.
+    ''' </summary>
+    Private Sub LayerCombo_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LayerCombo.SelectedIndexChanged
+        Dim layerRows(,) As Control = {{L1lbl, _Depth_0, _thick_0, _p200_0}, {L2lbl, _Depth_1, _thick_1, _p200_1}, {L3lbl, _Depth_2, _thick_2, _p200_2}, {L4lbl, _Depth_3, _thick_3, _p200_3}, {L5lbl, _Depth_4, _thick_4, _p200_4}, {L6lbl, _Depth_5, _thick_5, _p200_5}, {L7lbl, _Depth_6, _thick_6, _p200_6}}
+        lblNLayers.Text = LayerCombo.SelectedIndex + 1
+        For i As Integer = 0 To 6
+            For j As Integer = 0 To 3
+                layerRows(i, j).Visible = i <= LayerCombo.SelectedIndex
+                If i > LayerCombo.SelectedIndex And j > 1 Then layerRows(i, j).Text = ""
+            Next
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' The traffic totals are shown rounded to whole numbers with digit grouping, as the ESAL form
+    ''' shows them. Text that is not a number is left as typed.
+    ''' </summary>
+    Private Sub _traffictxt_0_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles _traffictxt_0.Leave
+        If IsNumeric(_traffictxt_0.Text) Then _traffictxt_0.Text = FormatNumber(_traffictxt_0.Text, 0, , , True)
+    End Sub
+
+    Private Sub _traffictxt_1_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles _traffictxt_1.Leave
+        If IsNumeric(_traffictxt_1.Text) Then _traffictxt_1.Text = FormatNumber(_traffictxt_1.Text, 0, , , True)
+    End Sub
+
 End Class
