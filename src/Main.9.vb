@@ -19,8 +19,8 @@ Partial Public Class Main
             MsgBox("The selected project has not been analyzed yet.", MsgBoxStyle.Exclamation, "Analysis Required")
         Else
             ' A new design shows only the new-design results. Any other value shows the existing
-            ' and overlay results, and overlay is turned off again when row 13 says no overlay is
-            ' needed or recommended.
+            ' and overlay results, and overlay is turned off again when the status cell (1,11) says
+            ' no overlay is needed or recommended.
             If frm.FpSpread1.Sheets("Mechanistic").Cells(1, 1).Value = "New Design" Then
                 DetailView.cmdViewNew.Enabled = True
                 DetailView.cmdViewExisting.Enabled = False
@@ -29,9 +29,9 @@ Partial Public Class Main
                 DetailView.cmdViewNew.Enabled = False
                 DetailView.cmdViewExisting.Enabled = True
                 DetailView.cmdViewOverlay.Enabled = True
-                If frm.FpSpread1.Sheets("Mechanistic").Cells(13, 1).Value = "NOT Required" Then
+                If frm.FpSpread1.Sheets("Mechanistic").Cells(1, 11).Value = "Overlay NOT Required" Then
                     DetailView.cmdViewOverlay.Enabled = False
-                ElseIf frm.FpSpread1.Sheets("Mechanistic").Cells(13, 1).Value = "NOT Recommended" Then
+                ElseIf frm.FpSpread1.Sheets("Mechanistic").Cells(1, 11).Value = "Overlay NOT Recommended" Then
                     DetailView.cmdViewOverlay.Enabled = False
                 End If
             End If

@@ -63,6 +63,10 @@ Partial Public Class MechanisticDesign
                     TheTopIndex = 0
                     ComputingOverlay = True
 
+                    ' ProcessResponses put metric entries back into the form, and the analysis reads
+                    ' US customary ones.
+                    If UnitType1.Checked = True Then MetricsToUSCustomary()
+
                     ' The overlay search starts at 1.5.
                     L1ThickTxt.Text = CStr(1.5)
 
@@ -86,6 +90,7 @@ Partial Public Class MechanisticDesign
                     ' is skipped.
                     If ACDamageOver100 = False Then
                         While (AllLayersAreAdequate() = False)
+                            If UnitType1.Checked = True Then MetricsToUSCustomary()
                             ' The thickness rises in 0.5 steps (1.5, 2.0, 2.5, ...) and never
                             ' drops below 1.5. The loop ends only when every layer passes or the
                             ' Excel step reports an error.

@@ -1,0 +1,163 @@
+Public Class MechanisticTests
+
+    Private Shared ReadOnly Projects As String = IO.Path.Combine(Application.StartupPath, "My FPD Projects")
+
+    ''' <summary>
+    ''' Puts traffic on the ESAL sheet as the ESAL job leaves it and opens Modules > Mechanistic
+    ''' Design.
+    ''' </summary>
+    Private Shared Function OpenDesign(book As EvroVel.TotalResults, Optional future As Double = 1000000.0, Optional past As Double = 0) As EvroVel.MechanisticDesign
+        Return Run(Function()
+                       Dim esal = book.FpSpread1.Sheets("ESAL")
+                       esal.Cells(5, 2).Value = 5000.0
+                       esal.Cells(25, 2).Value = future
+                       esal.Cells(25, 7).Value = past
+                       Dim m = EvroVel.My.MyProject.Forms.Main
+                       m.MechanisticDesignMethodToolStripMenuItem.PerformClick()
+                       Return m.MdiChildren.OfType(Of EvroVel.MechanisticDesign)().Single()
+                   End Function)
+    End Function
+
+    ''' <summary>A click on a label, as the mouse gives it.</summary>
+    Private Shared Sub ClickOn(target As Control)
+        GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(target, {EventArgs.Empty})
+    End Sub
+
+    ''' <summary>A double-click on the first cell of a lookup row (the grid's CellDoubleClick).</summary>
+    Private Shared Sub DoubleClickRow(spread As FarPoint.Win.Spread.FpSpread, row As Integer)
+        Dim args = Activator.CreateInstance(GetType(FarPoint.Win.Spread.CellClickEventArgs), Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance, Nothing, New Object() {row, 0}, Nothing)
+        Dim handlers = CType(GetType(FarPoint.Win.Spread.FpSpread).GetField("CellDoubleClickEvent", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(spread), [Delegate])
+        handlers.DynamicInvoke(spread, args)
+    End Sub
+
+    ''' <summary>
+    ''' Picks the "Default" location and the five layers of Data\SelectLayers.xml (asphalt, crushed
+    ''' aggregate base, subbase, select A, subgrade) from the lookups, and types the thicknesses
+    ''' 2, 3, 6 and 24 in where one is missing.
+    ''' </summary>
+    Private Shared Sub PickDefaultDesign(f As EvroVel.MechanisticDesign)
+        Run(Sub()
+                Dim m = EvroVel.My.MyProject.Forms.Main
+                ClickOn(f.SelectLocLbl)
+                DoubleClickRow(m.MdiChildren.OfType(Of EvroVel.SelectLocations3)().Single().FpSpread1, 1)
+                Dim labels = {f.SelectLayerLbl1, f.SelectLayerLbl2, f.SelectLayerLbl3, f.SelectLayerLbl4, f.SelectLayerLbl5}
+                For i = 0 To 4
+                    ClickOn(labels(i))
+                    DoubleClickRow(m.MdiChildren.OfType(Of EvroVel.SelectLayers)().Single().FpSpread1, i + 1)
+                Next
+                Dim thick = {f.L1ThickTxt, f.L2ThickTxt, f.L3ThickTxt, f.L4ThickTxt}
+                For i = 0 To 3
+                    If thick(i).Text = "" Then thick(i).Text = {"2", "3", "6", "24"}(i)
+                Next
+            End Sub)
+    End Sub
+
+    Private Shared Function Cell(book As EvroVel.TotalResults, row As Integer, col As Integer) As Object
+        Return Run(Function() book.FpSpread1.Sheets("Mechanistic").Cells(row, col).Value)
+    End Function
+
+    <Fact>
+    Public Sub NewDesignWritesTheLayeredElasticResults()
+        Dim book = NewProject("MechNew")
+        IO.File.Delete(IO.Path.Combine(Projects, "MechNew_New.csv"))
+        Dim f = OpenDesign(book)
+        ' Typed layers all alike (30 ksi) make a half-space: the stress under one tire is
+        ' Boussinesq's.
+        Run(Sub()
+                Assert.Equal("110", f.TirePressureTxt.Text)
+                Assert.Equal("4500", f.TireLoadTxt.Text)
+                f.LX_2.Text = "" : f.LY_2.Text = ""
+                f.SpringPTxt.Text = "25" : f.SummerPTxt.Text = "25" : f.FallPTxt.Text = "25" : f.WinterPTxt.Text = "25"
+                Dim rows = {({f.L1NameTxt, f.L1ThickTxt, f.L1SprMTxt, f.L1SumMTxt, f.L1FallMTxt, f.L1WinMTxt, f.L1SprPTxt, f.L1SumPTxt, f.L1FallPTxt, f.L1WinPTxt}),
+                            ({f.L2NameTxt, f.L2ThickTxt, f.L2SprMTxt, f.L2SumMTxt, f.L2FallMTxt, f.L2WinMTxt, f.L2SprPTxt, f.L2SumPTxt, f.L2FallPTxt, f.L2WinPTxt}),
+                            ({f.L3NameTxt, f.L3ThickTxt, f.L3SprMTxt, f.L3SumMTxt, f.L3FallMTxt, f.L3WinMTxt, f.L3SprPTxt, f.L3SumPTxt, f.L3FallPTxt, f.L3WinPTxt}),
+                            ({f.L4NameTxt, f.L4ThickTxt, f.L4SprMTxt, f.L4SumMTxt, f.L4FallMTxt, f.L4WinMTxt, f.L4SprPTxt, f.L4SumPTxt, f.L4FallPTxt, f.L4WinPTxt}),
+                            ({f.L5NameTxt, f.L5ThickTxt, f.L5SprMTxt, f.L5SumMTxt, f.L5FallMTxt, f.L5WinMTxt, f.L5SprPTxt, f.L5SumPTxt, f.L5FallPTxt, f.L5WinPTxt})}
+                For i = 0 To 4
+                    rows(i)(0).Text = "Layer " & (i + 1)
+                    rows(i)(1).Text = {"2", "3", "6", "24", ""}(i)
+                    For s = 0 To 3
+                        rows(i)(2 + s).Text = "30"
+                        rows(i)(6 + s).Text = "0.35"
+                    Next
+                Next
+                f.AnalyzeButton.PerformClick()
+            End Sub)
+        Assert.Empty(Messages)
+        Dim a = Math.Sqrt(4500 / (Math.PI * 110))
+        Dim boussinesq = Function(z As Double) 110 * (1 - z ^ 3 / (a * a + z * z) ^ 1.5)
+        ' Layers 2-5 are read at 2.01, 5.01, 11.01 and 35.00 in; rows 18 + 5(k-2), one a season.
+        Dim depths = {2.01, 5.01, 11.01, 35.0}
+        For k = 0 To 3
+            For season = 0 To 3
+                Assert.InRange(CDbl(Cell(book, 18 + 5 * k + season, 9)), boussinesq(depths(k)) * 0.99, boussinesq(depths(k)) * 1.01)
+            Next
+        Next
+        ' Header and 4 seasons x 5 layers x 2 points.
+        Assert.Equal(41, IO.File.ReadAllLines(IO.Path.Combine(Projects, "MechNew_New.csv")).SkipWhile(Function(l) Not l.StartsWith("Season")).Count())
+        ' Opened again, the form comes from the sheet; a stiffer top layer in spring lowers the
+        ' spring stress below it and leaves summer alone.
+        Run(Sub()
+                EvroVel.My.MyProject.Forms.Main.MechanisticDesignMethodToolStripMenuItem.PerformClick()
+                f = EvroVel.My.MyProject.Forms.Main.MdiChildren.OfType(Of EvroVel.MechanisticDesign)().Single()
+                Assert.Equal("Layer 3", f.L3NameTxt.Text)
+                Assert.Equal("6", f.L3ThickTxt.Text)
+                f.L1SprMTxt.Text = "300"
+                f.AnalyzeButton.PerformClick()
+            End Sub)
+        Assert.True(CDbl(Cell(book, 23, 9)) < boussinesq(5.01) * 0.9)
+        Assert.InRange(CDbl(Cell(book, 24, 9)), boussinesq(5.01) * 0.99, boussinesq(5.01) * 1.01)
+    End Sub
+
+    <Fact>
+    Public Sub OverlayDesignInMetricFindsTheOverlayThickness()
+        Dim book = NewProject("MechOverlay", overlay:=True)
+        Dim f = OpenDesign(book, past:=500000)
+        Run(Sub()
+                Assert.StartsWith("Overlay Mechanistic", f.Text)
+                Assert.Equal("1.5", f.L1ThickTxt.Text)
+            End Sub)
+        PickDefaultDesign(f)
+        Run(Sub()
+                f.UnitType1.Checked = True
+                f.AnalyzeButton.PerformClick()
+            End Sub)
+        Assert.Empty(Messages)
+        ' The existing structure (layers 2-5) fails in the subbase; 1.5 in of asphalt overlay is
+        ' not enough, 2 in (50.8 mm) is.
+        Assert.Equal("50.8", CStr(Cell(book, 14, 1)))
+        Assert.Equal("All layer damages less than 100%.", Cell(book, 1, 11))
+        Assert.InRange(CDbl(Cell(book, 27, 12)), 71.0, 72.0)
+        Assert.True(IO.File.Exists(IO.Path.Combine(Projects, "MechOverlay_Existing.csv")))
+        Assert.True(IO.File.Exists(IO.Path.Combine(Projects, "MechOverlay_Overlay.csv")))
+    End Sub
+
+    <Fact>
+    Public Sub ResponsesViewOpensTheAnalysisFiles()
+        Dim book = NewProject("MechView", overlay:=True)
+        Dim m = Run(Function() EvroVel.My.MyProject.Forms.Main)
+        Run(Sub() m.ViewMechanisticAnalysisOutputToolStripMenuItem.PerformClick())
+        Assert.Equal({"The selected project has not been analyzed yet."}, Messages)
+        Assert.False(Run(Function() m.MdiChildren.OfType(Of EvroVel.DetailedMechOutput)().Any(Function(d) d.Visible)))
+        ' Few future loads: the existing pavement suffices, and no overlay file is made.
+        IO.File.Delete(IO.Path.Combine(Projects, "MechView_Overlay.csv"))
+        Dim f = OpenDesign(book, future:=10000, past:=10000)
+        PickDefaultDesign(f)
+        Messages.Clear()
+        Run(Sub() f.AnalyzeButton.PerformClick())
+        Assert.StartsWith("The existing pavement structure is sufficient", Messages.Single())
+        Run(Sub() m.ViewMechanisticAnalysisOutputToolStripMenuItem.PerformClick())
+        Dim view = Child(Of EvroVel.DetailedMechOutput)("")
+        Dim shown = Run(Function()
+                            Assert.False(view.cmdViewNew.Enabled)
+                            Assert.False(view.cmdViewOverlay.Enabled)
+                            view.cmdViewExisting.PerformClick()
+                            Dim win = Application.OpenForms.Cast(Of Form)().Single(Function(w) w.Text = "MechView_Existing.csv")
+                            Dim rows = win.Controls.OfType(Of TabControl)().Single().TabPages(0).Controls.OfType(Of DataGridView)().Single().Rows.Count
+                            win.Close()
+                            Return rows
+                        End Function)
+        Assert.Equal(IO.File.ReadAllLines(IO.Path.Combine(Projects, "MechView_Existing.csv")).Length, shown)
+    End Sub
+
+End Class
