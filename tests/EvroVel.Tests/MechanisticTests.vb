@@ -93,6 +93,8 @@ Public Class MechanisticTests
                 Assert.InRange(CDbl(Cell(book, 18 + 5 * k + season, 9)), boussinesq(depths(k)) * 0.99, boussinesq(depths(k)) * 1.01)
             Next
         Next
+        ' The project file is saved with the results.
+        Assert.Contains("Layer 5", IO.File.ReadAllText(CStr(Run(Function() book.FpSpread1.Sheets("Project Info").Cells(10, 1).Text))))
         ' Header and 4 seasons x 5 layers x 2 points.
         Assert.Equal(41, IO.File.ReadAllLines(IO.Path.Combine(Projects, "MechNew_New.csv")).SkipWhile(Function(l) Not l.StartsWith("Season")).Count())
         ' Opened again, the form comes from the sheet; a stiffer top layer in spring lowers the
