@@ -103,7 +103,10 @@ Public Module UI
                 info.DesignerTxt.Text = "Tester"
                 info.LanesComboBox.Text = "2"
                 info.DesignPeriodTxt.Text = "20"
-                If overlay Then info.OverlayRadio.Checked = True Else info.NewDesignRadio.Checked = True
+                ' Both choices are clicked, as a user may, so the Excess Fines menu follows the
+                ' design type even after an earlier overlay project.
+                info.OverlayRadio.Checked = True
+                If Not overlay Then info.NewDesignRadio.Checked = True
                 Answers.Enqueue(path)
                 info.SaveData()
             End Sub)
