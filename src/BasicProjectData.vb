@@ -37,8 +37,7 @@ Public Class BasicProjectData
 
     End Sub
     Private Sub BasicProjectData_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        ' Making Main the MDI parent adds this form to Main.MdiChildren. The OverlayRadio handler
-        ' relies on that when it reads a count of 1 as no workbook open.
+        ' Making Main the MDI parent adds this form to Main.MdiChildren.
         Me.MdiParent = Main
         ProjectInfoDataChanged = False
         ' This is reset to True on every load, so the close prompt then depends on
@@ -62,12 +61,18 @@ Public Class BasicProjectData
         Dim i, j As Integer
 
         'Find the Main Form Child
-        If Main.MdiChildren.Count = 1 Then
+        For i = 0 To Main.MdiChildren.Count - 1
+            ' This matches the first eight characters of the title, which SaveData sets to
+            ' "Workbook: " plus the project name. If several children match, the last one in
+            ' MdiChildren is used.
+            If Mid(Main.MdiChildren(i).Text, 1, 8) = "Workbook" Then
+                TotalChild = Main.MdiChildren(i)
+            End If
+        Next
+        If TotalChild Is Nothing Then
             '0 Forms are open
             If OverlayRadio.Checked = True Then
-                ' Load makes Main the parent of this form, so a single MDI child is this form
-                ' itself. With no workbook open, only the Excess Fines button and menu are
-                ' toggled.
+                ' With no workbook open, only the Excess Fines button and menu are toggled.
                 cmdExcFines.Enabled = False
                 Main.ExcessFinesDesignToolStripMenuItem.Enabled = False 'Disable Fines menu
             Else
@@ -76,15 +81,6 @@ Public Class BasicProjectData
                 Main.ExcessFinesDesignToolStripMenuItem.Enabled = True 'Enable Fines menu
             End If
         Else
-            For i = 0 To Main.MdiChildren.Count - 1
-                ' This matches the first eight characters of the title, which SaveData sets to
-                ' "Workbook: " plus the project name. If several children match, the last one in
-                ' MdiChildren is used.
-                If Mid(Main.MdiChildren(i).Text, 1, 8) = "Workbook" Then
-                    TotalChild = Main.MdiChildren(i)
-                End If
-            Next
-
             ' The prompt and the sheet rewrite run only when Project Info row 8 holds the opposite
             ' design type. Any other value there just toggles the Excess Fines controls.
             If OverlayRadio.Checked = True Then
@@ -502,7 +498,7 @@ Public Class BasicProjectData
             TotalChild.FpSpread1.Sheets("LCCA").Cells(0, 1).Text = ProjectNameTxt.Text
             TotalChild.FpSpread1.Sheets("Project Info").Cells(1, 1).Text = ProjectNumberTxt.Text
             TotalChild.FpSpread1.Sheets("Mechanistic").Cells(0, 6).Text = ProjectNumberTxt.Text
-            TotalChild.FpSpread1.Sheets("LCCA").Cells(0, 6).Text = ProjectNumberTxt.Text
+            TotalChild.FpSpread1.Sheets("LCCA").Cells(0, 5).Text = ProjectNumberTxt.Text
             TotalChild.FpSpread1.Sheets("Project Info").Cells(2, 1).Text = DesignerTxt.Text
             TotalChild.FpSpread1.Sheets("Mechanistic").Cells(1, 6).Text = DesignerTxt.Text
             TotalChild.FpSpread1.Sheets("LCCA").Cells(2, 1).Text = DesignerTxt.Text

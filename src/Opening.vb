@@ -137,6 +137,7 @@ Public Class Opening
         ' Set before OpenExistingProject so the flag is already in place while that call runs.
         gCopyTo = True
         Main.OpenExistingProject()
+        gCopyTo = False
 
         ' No MDI child means nothing was opened, so there is nothing to copy.
         If Main.MdiChildren.Count = 0 Then
