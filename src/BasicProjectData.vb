@@ -502,7 +502,7 @@ Public Class BasicProjectData
             TotalChild.FpSpread1.Sheets("LCCA").Cells(0, 1).Text = ProjectNameTxt.Text
             TotalChild.FpSpread1.Sheets("Project Info").Cells(1, 1).Text = ProjectNumberTxt.Text
             TotalChild.FpSpread1.Sheets("Mechanistic").Cells(0, 6).Text = ProjectNumberTxt.Text
-            TotalChild.FpSpread1.Sheets("LCCA").Cells(0, 6).Text = ProjectNumberTxt.Text
+            TotalChild.FpSpread1.Sheets("LCCA").Cells(0, 5).Text = ProjectNumberTxt.Text
             TotalChild.FpSpread1.Sheets("Project Info").Cells(2, 1).Text = DesignerTxt.Text
             TotalChild.FpSpread1.Sheets("Mechanistic").Cells(1, 6).Text = DesignerTxt.Text
             TotalChild.FpSpread1.Sheets("LCCA").Cells(2, 1).Text = DesignerTxt.Text

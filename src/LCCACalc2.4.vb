@@ -415,7 +415,7 @@ Partial Public Class LCCACalc2
             CBScenario.Items.Remove(pcNum)
             For i As Integer = 1 To pcNum - strMbr
                 For j As Integer = 1 To 50
-                    If lccaDetailedPlans(strMbr, j).Description = Nothing Then
+                    If lccaDetailedPlans(strMbr + i, j).Description = Nothing And lccaDetailedPlans(strMbr + i - 1, j).Description = Nothing Then
                         NoAct = j - 1
                         j = 50
                     End If

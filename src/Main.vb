@@ -416,19 +416,19 @@ Partial Public Class Main
                 ' layout needs the matching cell here.
                 LocalResultsForm.FpSpread1.Sheets("Project Info").Cells(0, 1).Value = NewProjectInfoForm.ProjectNameTxt.Text
                 LocalResultsForm.FpSpread1.Sheets("Mechanistic").Cells(0, 1).Value = NewProjectInfoForm.ProjectNameTxt.Text
-                LocalResultsForm.FpSpread1.Sheets("LCCA").Cells(1, 1).Value = NewProjectInfoForm.ProjectNameTxt.Text
+                LocalResultsForm.FpSpread1.Sheets("LCCA").Cells(0, 1).Value = NewProjectInfoForm.ProjectNameTxt.Text
                 LocalResultsForm.FpSpread1.Sheets("Project Info").Cells(1, 1).Value = NewProjectInfoForm.ProjectNumberTxt.Text
                 LocalResultsForm.FpSpread1.Sheets("Mechanistic").Cells(0, 6).Value = NewProjectInfoForm.ProjectNumberTxt.Text
-                LocalResultsForm.FpSpread1.Sheets("LCCA").Cells(2, 1).Value = NewProjectInfoForm.ProjectNumberTxt.Text
+                LocalResultsForm.FpSpread1.Sheets("LCCA").Cells(0, 5).Value = NewProjectInfoForm.ProjectNumberTxt.Text
                 LocalResultsForm.FpSpread1.Sheets("Project Info").Cells(2, 1).Value = NewProjectInfoForm.DesignerTxt.Text
                 LocalResultsForm.FpSpread1.Sheets("Mechanistic").Cells(1, 6).Value = NewProjectInfoForm.DesignerTxt.Text
-                LocalResultsForm.FpSpread1.Sheets("LCCA").Cells(1, 5).Value = NewProjectInfoForm.DesignerTxt.Text
+                LocalResultsForm.FpSpread1.Sheets("LCCA").Cells(2, 1).Value = NewProjectInfoForm.DesignerTxt.Text
                 LocalResultsForm.FpSpread1.Sheets("Project Info").Cells(3, 1).Value = NewProjectInfoForm.DesignDatePicker.Value
                 LocalResultsForm.FpSpread1.Sheets("Mechanistic").Cells(0, 10).Value = NewProjectInfoForm.DesignDatePicker.Value
                 ' Replaces the picker value just stored, so the Mechanistic sheet holds the date
                 ' of saving rather than the design date.
                 LocalResultsForm.FpSpread1.Sheets("Mechanistic").Cells(0, 10).Value = System.DateTime.Now.ToShortDateString
-                LocalResultsForm.FpSpread1.Sheets("LCCA").Cells(2, 5).Value = NewProjectInfoForm.DesignDatePicker.Value
+                LocalResultsForm.FpSpread1.Sheets("LCCA").Cells(0, 9).Value = NewProjectInfoForm.DesignDatePicker.Value
                 ' The lane count is stored as the combo box text, not as a number.
                 LocalResultsForm.FpSpread1.Sheets("Project Info").Cells(5, 1).Value = NewProjectInfoForm.LanesComboBox.Text
                 LocalResultsForm.FpSpread1.Sheets("LCCA").Cells(3, 4).Value = NewProjectInfoForm.LanesComboBox.Text
