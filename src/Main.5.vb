@@ -298,6 +298,11 @@ Partial Public Class Main
             MdiChildren(0).Close()
 
 
+        ElseIf formCounts > 4 Then
+            For k As Integer = formCounts - 1 To 0 Step -1
+                MdiChildren(k).Close()
+            Next
+
         ElseIf formCounts = 0 Then
 
         End If

@@ -22,9 +22,13 @@ Public Class TotalResults
         Dim range As FarPoint.Win.Spread.Model.CellRange = sheet.GetSelection(0)
         If range Is Nothing Then Exit Sub
         Dim text As New System.Text.StringBuilder
-        For r As Integer = Math.Max(range.Row, 0) To Math.Max(range.Row, 0) + Math.Max(range.RowCount, 1) - 1
-            For c As Integer = Math.Max(range.Column, 0) To Math.Max(range.Column, 0) + Math.Max(range.ColumnCount, 1) - 1
-                If c > Math.Max(range.Column, 0) Then text.Append(vbTab)
+        Dim row0 As Integer = Math.Max(range.Row, 0), col0 As Integer = Math.Max(range.Column, 0)
+        ' A whole row or column (picked on its header) has a count of -1: it runs to the sheet's end.
+        Dim rows As Integer = If(range.RowCount < 0, sheet.RowCount - row0, range.RowCount)
+        Dim cols As Integer = If(range.ColumnCount < 0, sheet.ColumnCount - col0, range.ColumnCount)
+        For r As Integer = row0 To row0 + rows - 1
+            For c As Integer = col0 To col0 + cols - 1
+                If c > col0 Then text.Append(vbTab)
                 text.Append(sheet.Cells(r, c).Text)
             Next
             text.Append(vbCrLf)
