@@ -44,7 +44,7 @@ Namespace FarPoint.Win.Spread
         Private Const TabH As Integer = 22, HeadH As Integer = 20, HeadW As Integer = 40
         Private mActive As Integer = -1
         Private ReadOnly vsb As New VScrollBar, hsb As New HScrollBar
-        Private WithEvents Editor As New TextBox With {.Visible = False, .Multiline = True, .WordWrap = False, .BorderStyle = BorderStyle.None}
+        Private WithEvents Editor As New TextBox With {.Visible = False, .Multiline = True, .AcceptsTab = True, .WordWrap = False, .BorderStyle = BorderStyle.None}
         Private editing, quiet, dragging As Boolean
         Private editRow, editCol As Integer, editOldValue As Object, editOldText As String
         Private anchorRow, anchorCol As Integer
@@ -235,15 +235,15 @@ Namespace FarPoint.Win.Spread
             hsb.SetBounds(tabW, Height - TabH, Math.Max(0, Width - tabW - vsb.Width), TabH)
         End Sub
 
-        ''' <summary>Last row or column (from the first shown) that is at least partly in the grid.</summary>
-        Private Function LastVisible(isRow As Boolean) As Integer
+        ''' <summary>Last row or column (from the first shown) that is at least partly in the grid (with whole: wholly in it).</summary>
+        Private Function LastVisible(isRow As Boolean, Optional whole As Boolean = False) As Integer
             Dim s = ActiveSheet, g = GridRect
             Dim i = If(isRow, s.TopRow, s.LeftCol), room = If(isRow, g.Height - HeadHeight, g.Width - HeadWidth)
             Dim n = If(isRow, s.RowCount, s.ColumnCount), pos As Single = 0
             While i < n AndAlso pos < room
                 pos += s.LineSize(isRow, i) : i += 1
             End While
-            Return i - 1
+            Return If(whole AndAlso pos > room, i - 2, i - 1)
         End Function
 
         Private Sub UpdateScrollBars()
@@ -406,9 +406,9 @@ Namespace FarPoint.Win.Spread
             s.ActiveRow = Math.Max(0, Math.Min(r, s.RowCount - 1)) : s.ActiveCol = Math.Max(0, Math.Min(c, s.ColumnCount - 1))
             s.Selection = range
             If s.ActiveRow < s.TopRow Then s.TopRow = s.ActiveRow
-            While s.ActiveRow >= LastVisible(True) AndAlso s.TopRow < s.ActiveRow : s.TopRow += 1 : End While
+            While s.ActiveRow > LastVisible(True, True) AndAlso s.TopRow < s.ActiveRow : s.TopRow += 1 : End While
             If s.ActiveCol < s.LeftCol Then s.LeftCol = s.ActiveCol
-            While s.ActiveCol >= LastVisible(False) AndAlso s.LeftCol < s.ActiveCol : s.LeftCol += 1 : End While
+            While s.ActiveCol > LastVisible(False, True) AndAlso s.LeftCol < s.ActiveCol : s.LeftCol += 1 : End While
             Invalidate()
             RaiseEvent SelectionChanged(Me, New SelectionChangedEventArgs(Me))
         End Sub
