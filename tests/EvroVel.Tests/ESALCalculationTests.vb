@@ -53,11 +53,7 @@ Public Class ESALCalculationTests
 
         ' Toolbar "Save File", then the project is opened again from its file.
         Run(Sub() EvroVel.My.MyProject.Forms.Main.ToolStripButton3.PerformClick())
-        Dim m = MainWindow()
-        Run(Sub()
-                Answers.Enqueue(path)
-                m.OpenExistingProject()
-            End Sub)
+        OpenExisting(path)
         f = OpenESAL()
         Run(Sub()
                 Assert.Equal({"20", "2020", "2015", "60", "40", "5", "2005", "55", "4"}, {f.DesignPeriodTxt.Text, f.DesignYearTxt.Text, f.BaseYearTxt.Text, f.BaseLane1PTxt.Text, f.BaseLane2PTxt.Text, f.Base2AxlAADT.Text, f.HistoricYearTxt.Text, f.HistLane1PTxt.Text, f.Hist2AxlAADT.Text})

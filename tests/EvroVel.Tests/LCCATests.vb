@@ -2,9 +2,7 @@ Public Class LCCATests
 
     ''' <summary>Double-clicks the first column of a row of the activity lookup, as the user picks an activity.</summary>
     Private Shared Sub PickActivity(ByVal row As Integer)
-        Dim pick = Lookup()
-        Dim args = Activator.CreateInstance(GetType(FarPoint.Win.Spread.CellClickEventArgs), Hidden, Nothing, {row, 0}, Nothing)
-        pick.GetType().GetMethod("FpSpread1_CellDoubleClick", Hidden).Invoke(pick, {pick.FpSpread1, args})
+        DoubleClickRow(Lookup().FpSpread1, row)
     End Sub
 
     Private Const Hidden As Reflection.BindingFlags = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance

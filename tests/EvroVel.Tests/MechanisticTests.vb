@@ -23,13 +23,6 @@ Public Class MechanisticTests
         GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(target, {EventArgs.Empty})
     End Sub
 
-    ''' <summary>A double-click on the first cell of a lookup row (the grid's CellDoubleClick).</summary>
-    Private Shared Sub DoubleClickRow(spread As FarPoint.Win.Spread.FpSpread, row As Integer)
-        Dim args = Activator.CreateInstance(GetType(FarPoint.Win.Spread.CellClickEventArgs), Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance, Nothing, New Object() {row, 0}, Nothing)
-        Dim handlers = CType(GetType(FarPoint.Win.Spread.FpSpread).GetField("CellDoubleClickEvent", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(spread), [Delegate])
-        handlers.DynamicInvoke(spread, args)
-    End Sub
-
     ''' <summary>
     ''' Picks the "Default" location and the five layers of Data\SelectLayers.xml (asphalt, crushed
     ''' aggregate base, subbase, select A, subgrade) from the lookups, and types the thicknesses

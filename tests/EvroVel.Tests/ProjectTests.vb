@@ -19,14 +19,6 @@ Public Class ProjectTests
         Return Run(Function() EvroVel.My.MyProject.Forms.Main)
     End Function
 
-    ' Opens a saved workbook with File > Open Existing, answering the open dialog with the path.
-    Private Function OpenExisting(ByVal path As String) As EvroVel.TotalResults
-        Dim m = MainWindow()
-        Answers.Enqueue(path)
-        Run(Sub() m.OpenToolStripMenuItem.PerformClick())
-        Return Child(Of EvroVel.TotalResults)("Workbook")
-    End Function
-
     <Fact>
     Public Sub NewProjectFromFileMenuSavesTheWorkbookAndGoesOnToMechanistic()
         Dim m = MainWindow()

@@ -113,6 +113,21 @@ Public Module UI
         Return Child(Of EvroVel.TotalResults)("Workbook")
     End Function
 
+    ''' <summary>Opens a saved workbook with File > Open Existing, answering the open dialog with the path.</summary>
+    Public Function OpenExisting(ByVal path As String) As EvroVel.TotalResults
+        Dim m = MainWindow()
+        Answers.Enqueue(path)
+        Run(Sub() m.OpenToolStripMenuItem.PerformClick())
+        Return Child(Of EvroVel.TotalResults)("Workbook")
+    End Function
+
+    ''' <summary>A double-click on the first cell of a lookup row (the grid's CellDoubleClick), on the UI thread.</summary>
+    Public Sub DoubleClickRow(ByVal spread As FarPoint.Win.Spread.FpSpread, ByVal row As Integer)
+        Dim args = Activator.CreateInstance(GetType(FarPoint.Win.Spread.CellClickEventArgs), BindingFlags.NonPublic Or BindingFlags.Instance, Nothing, New Object() {row, 0}, Nothing)
+        Dim handlers = CType(GetType(FarPoint.Win.Spread.FpSpread).GetField("CellDoubleClickEvent", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(spread), [Delegate])
+        handlers.DynamicInvoke(spread, args)
+    End Sub
+
     Private Sub AnswerDialogs(ByVal sender As Object, ByVal e As EventArgs)
         For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
             If Not f.Visible OrElse Not f.Modal Then Continue For
