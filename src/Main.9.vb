@@ -173,6 +173,9 @@ Partial Public Class Main
                 End If
             Catch Ex As Exception
                 MessageBox.Show("Cannot read file from disk. Original error: " & Ex.Message)
+                TotalResults.Close()
+                Me.Cursor = Cursors.Default
+                Exit Sub
             Finally
                 ' Check this again, since we need to make sure we didn't throw an exception on open.
                 If (myStream IsNot Nothing) Then

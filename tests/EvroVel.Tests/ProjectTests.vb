@@ -83,6 +83,14 @@ Public Class ProjectTests
         IO.File.Copy(path, lcca)
         Assert.Null(OpenExisting(lcca))
         Assert.Contains("This is a LCCA-specific file, not a project workbook. Open one without the -lcca surfix", Messages)
+
+        ' A file that is not a workbook leaves the program up with no project open.
+        Dim notes As String = IO.Path.Combine(TempFolder(), "notes.xml")
+        IO.File.WriteAllText(notes, "notes")
+        Assert.Null(OpenExisting(notes))
+        Assert.Contains(Messages, Function(t) t.StartsWith("Cannot read file from disk. Original error: "))
+        Assert.Null(Child(Of EvroVel.BasicProjectData)("Project Info"))
+        Assert.Equal("P-100", Cell(OpenExisting(path), "Project Info", 1, 1))
     End Sub
 
     <Fact>
