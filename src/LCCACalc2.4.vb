@@ -399,10 +399,11 @@ Partial Public Class LCCACalc2
         If lastPlan = True Then
             CBScenario.Items.Remove(strMbr)
             pcNum = CBScenario.Items.Count
-            ' If scenarios remain, the new last scenario is shown. Otherwise scenario 1 is added
-            ' back, so the list never stays empty.
+            ' If scenarios remain, the new last scenario is selected and shown. Otherwise scenario
+            ' 1 is added back, so the list never stays empty.
             If pcNum >= 1 Then
-                strMbr = CBScenario.Items.Count
+                CBScenario.SelectedIndex = pcNum - 1
+                strMbr = CBScenario.SelectedItem
             Else
                 CBScenario.Items.Insert(pcNum - 1 + 1, pcNum + 1)
 
@@ -433,6 +434,10 @@ Partial Public Class LCCACalc2
                     lccaDetailedPlans(strMbr + i - 1, j).AnnualMaint = lccaDetailedPlans(strMbr + i, j).AnnualMaint
                     lccaDetailedPlans(strMbr + i - 1, j).PV = lccaDetailedPlans(strMbr + i, j).PV
                 Next
+            Next
+            ' The old last slot, now past the end, is left empty.
+            For j As Integer = 1 To 50
+                lccaDetailedPlans(pcNum, j) = Nothing
             Next
         End If
         ' The count box follows the combo after every delete.

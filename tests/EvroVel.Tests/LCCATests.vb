@@ -90,6 +90,7 @@ Public Class LCCATests
         Run(Sub()
                 Assert.Equal("SUMMARY", sheet.Cells(4, 0).Value)
                 Assert.Equal("DETAILED CALCULATIONS", sheet.Cells(10, 0).Value)
+                Assert.Equal("Present", sheet.Cells(12, 10).Value)
                 Assert.Equal(2, CInt(sheet.Cells(6, 0).Value))
                 Assert.Equal(pv2, sheet.Cells(6, 1).Text)
                 Assert.Equal(1, CInt(sheet.Cells(7, 0).Value))
@@ -129,15 +130,29 @@ Public Class LCCATests
     <Fact>
     Public Sub DeletingAScenarioMovesTheNextOneDownWithAllItsActivities()
         Dim lcca = OpenFilled()
+        Dim book = Child(Of EvroVel.TotalResults)("Workbook")
+        Dim names = Function() lcca.DataGridView1.Rows.Cast(Of DataGridViewRow)().Select(Function(r) CStr(r.Cells(0).Value)).Where(Function(t) t IsNot Nothing).ToArray()
         Run(Sub()
                 TypeScenario(lcca, {"Reconstruction", "20", "1200000", "15", "2000"})
                 TypeScenario(lcca, {"Reconstruction", "20", "1200000", "15", "2000"}, {"Chip Seal", "8", "50000", "2", "1000"})
                 Dim pv2 As String = lcca.txtScenarioPV.Text
+                TypeScenario(lcca, {"Mill and Fill", "30", "400000", "5", "500"})
                 lcca.CBScenario.SelectedIndex = 0
                 lcca.cmdDeleteScenario.PerformClick()
-                Assert.Equal("1", lcca.txtProjectScenarios.Text)
-                Assert.Equal({"Reconstruction", "Chip Seal", "Salvage"}, lcca.DataGridView1.Rows.Cast(Of DataGridViewRow)().Take(3).Select(Function(r) CStr(r.Cells(0).Value)))
+                Assert.Equal("2", lcca.txtProjectScenarios.Text)
+                Assert.Equal({"Reconstruction", "Chip Seal", "Salvage"}, names())
                 Assert.Equal(pv2, lcca.txtScenarioPV.Text)
+                ' The freed last slot holds nothing when a scenario is added again.
+                lcca.cmdAddScenario.PerformClick()
+                Assert.Empty(names())
+                ' Deleting the last scenario selects the new last one, and an edit there reaches the report.
+                lcca.cmdDeleteScenario.PerformClick()
+                Assert.Equal(2, CInt(lcca.CBScenario.SelectedItem))
+                Assert.Equal({"Mill and Fill", "Salvage"}, names())
+                lcca.DataGridView1.Rows(0).Cells(3).Value = "300000"
+                lcca.cmdComputePV.PerformClick()
+                lcca.cmdRunLCCA.PerformClick()
+                Assert.Equal({"Mill and Fill", "1,200,000"}, {book.FpSpread1.Sheets("LCCA").Cells(18, 1).Text, book.FpSpread1.Sheets("LCCA").Cells(18, 4).Text})
             End Sub)
     End Sub
 
