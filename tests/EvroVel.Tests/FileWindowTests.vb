@@ -79,6 +79,44 @@ Public Class FileWindowTests
         Assert.Equal({"This function (Ctrl + C) is assigned for the workbook"}, Messages)
     End Sub
 
+    <Fact>
+    Public Sub HelpOpensTheManualAndTheAboutBoxWithTheVersion()
+        Dim m = MainWindow()
+        Run(Sub()
+                m.ContentsToolStripMenuItem.PerformClick()
+                m.AboutToolStripMenuItem.PerformClick()
+            End Sub)
+        Assert.NotNull(Child(Of EvroVel.FPDManual)("Manual"))
+        Assert.StartsWith(EvroVel.gSoftwareVersion, Run(Function() Child(Of EvroVel.AboutBox)("About").VersionLabel.Text))
+    End Sub
+
+    <Fact>
+    Public Sub ViewTilesAndCascadesTheOpenWindows()
+        Dim m = MainWindow()
+        Run(Sub()
+                For k = 1 To 3
+                    m.ContentsToolStripMenuItem.PerformClick()
+                Next
+            End Sub)
+        ' The windows' places after a View command, in the order of their left edge, then top.
+        Dim arrange = Function(item As ToolStripMenuItem) Run(Function()
+                                                                  item.PerformClick()
+                                                                  Return m.MdiChildren.Select(Function(f) f.Bounds).OrderBy(Function(b) b.Left).ThenBy(Function(b) b.Top).ToList()
+                                                              End Function)
+        ' Side by side: one top, each window starting where the one before ends.
+        Dim tiles = arrange(m.TileVerticalToolStripMenuItem)
+        Assert.Single(tiles.Select(Function(b) b.Top).Distinct())
+        Assert.Equal({tiles(0).Right, tiles(1).Right}, {tiles(1).Left, tiles(2).Left})
+        ' One above the other.
+        tiles = arrange(m.TileHorizontalToolStripMenuItem)
+        Assert.Single(tiles.Select(Function(b) b.Left).Distinct())
+        Assert.Equal({tiles(0).Bottom, tiles(1).Bottom}, {tiles(1).Top, tiles(2).Top})
+        ' Stepped down and to the right, each the same size.
+        tiles = arrange(m.CascadeToolStripMenuItem)
+        Assert.True(tiles(0).Left < tiles(1).Left AndAlso tiles(1).Left < tiles(2).Left AndAlso tiles(0).Top < tiles(1).Top AndAlso tiles(1).Top < tiles(2).Top)
+        Assert.Single(tiles.Select(Function(b) b.Size).Distinct())
+    End Sub
+
     ''' <summary>A left-button mouse event on cell (row, column) of the spread; -1 is the header.</summary>
     Private Shared Sub Mouse(ByVal spread As FarPoint.Win.Spread.FpSpread, ByVal handler As String, ByVal row As Integer, ByVal column As Integer)
         Dim s = spread.ActiveSheet
