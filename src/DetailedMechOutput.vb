@@ -22,7 +22,12 @@ Public Class DetailedMechOutput
         ExcelApp = CreateObject("Excel.Application")
 
         Dim ExcelWBook As Excel.Workbook 'Opens the workbook.
-        ExcelWBook = ExcelApp.Workbooks.Open(fileName)
+        Try
+            ExcelWBook = ExcelApp.Workbooks.Open(fileName)
+        Catch
+            ExcelApp.Quit()
+            Throw
+        End Try
 
         ExcelApp.WindowState = Excel.XlWindowState.xlMaximized ' Optionally sets the windowstate property
         ' Excel keeps running after this dialog closes, and the user closes it.
@@ -42,7 +47,12 @@ Public Class DetailedMechOutput
         ExcelApp = CreateObject("Excel.Application")
 
         Dim ExcelWBook As Excel.Workbook 'Opens the workbook.
-        ExcelWBook = ExcelApp.Workbooks.Open(fileName)
+        Try
+            ExcelWBook = ExcelApp.Workbooks.Open(fileName)
+        Catch
+            ExcelApp.Quit()
+            Throw
+        End Try
 
         ExcelApp.WindowState = Excel.XlWindowState.xlMaximized ' Optionally sets the windowstate property
         ExcelApp.Visible = True ' Returns control of Excel to the user.
@@ -60,7 +70,12 @@ Public Class DetailedMechOutput
         ExcelApp = CreateObject("Excel.Application")
 
         Dim ExcelWBook As Excel.Workbook 'Opens the workbook.
-        ExcelWBook = ExcelApp.Workbooks.Open(fileName)
+        Try
+            ExcelWBook = ExcelApp.Workbooks.Open(fileName)
+        Catch
+            ExcelApp.Quit()
+            Throw
+        End Try
 
         ExcelApp.WindowState = Excel.XlWindowState.xlMaximized ' Optionally sets the windowstate property
         ExcelApp.Visible = True ' Returns control of Excel to the user.

@@ -1,7 +1,8 @@
 ' Stand-in for the spreadsheet application that DetailedMechOutput starts through
 ' CreateObject("Excel.Application") (namespace Microsoft.Office.Interop.Excel). It has only the
-' members that form calls: Workbooks.Open(path), WindowState and Visible. Open reads the file as
-' comma-separated rows and fails on a missing file; Visible = True shows the rows in a plain window.
+' members that form calls: Workbooks.Open(path), WindowState, Visible and Quit. Open reads the file as
+' comma-separated rows and fails on a missing file; Visible = True shows the rows in a plain window;
+' Quit closes that window and forgets the opened workbooks.
 Imports System.Runtime.InteropServices
 
 Namespace Microsoft.Office.Interop.Excel
@@ -31,6 +32,12 @@ Namespace Microsoft.Office.Interop.Excel
                 Workbooks.Window.Show()
             End Set
         End Property
+
+        Public Sub Quit()
+            If Workbooks.Window IsNot Nothing Then Workbooks.Window.Close()
+            Workbooks.Window = Nothing
+            Workbooks.Opened.Clear()
+        End Sub
     End Class
 
     Public Class Workbooks
