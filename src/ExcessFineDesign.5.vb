@@ -81,9 +81,9 @@ Partial Public Class ExcessFineDesign
 
             If _unitsOption_0.Checked = True Then PaveT(i).Text = Str(37.5 + i * 12.5)
             If _unitsOption_1.Checked = True Then PaveT(i).Text = Str(1.5 + i * 0.5)
-            ' Int drops the fraction of a value that is already a multiple of 12.5, so 37.5 shows
-            ' as 37.
-            If _unitsOption_0.Checked = True Then BaseT(i).Text = Str(Int(CDbl(Stabil_Base(thick, 37.5 + i * 12.5))))
+            ' The value is already a multiple of 12.5 and is shown whole, so 37.5 shows
+            ' as 37.5.
+            If _unitsOption_0.Checked = True Then BaseT(i).Text = Str(CDbl(Stabil_Base(thick, 37.5 + i * 12.5)))
             If _unitsOption_1.Checked = True Then BaseT(i).Text = Str(Stabil_Base(thick, 1.5 + i * 0.5))
 
             Select Case i

@@ -32,10 +32,10 @@ Public Class ExcessFineDesignTests
         '  rut 1.37269, deflection 1.42 + 0.089 * 1.37269 = 1.54217, cut to 1.542 mm
         ' Pave_Thick at 200 (thousand) ESALs: 725.26 * Sqrt(1 - 0.99912^2) + 47.13 = 77.58 mm, to 12.5 mm: 75.
         ' Base_Table: (75 - 37.5) / 12.5 = 3, designs 37.5 to 75; Marshall 800 lb shown as 363 kg gives
-        ' 0.57004, so bases (75 - 37.5) / 0.57004 = 65.8 -> 62.5 (shown 62), 43.9 -> 50, 21.9 -> 25, 0.
+        ' 0.57004, so bases (75 - 37.5) / 0.57004 = 65.8 -> 62.5, 43.9 -> 50, 21.9 -> 25, 0.
         Assert.Equal("1.542  mm", Run(Function() f.DeflectionText.Text))
         Assert.Equal(" 75 mm", Run(Function() f.Thickness.Text))
-        Assert.Equal({" 37.5", " 62", " 50", " 50", " 62.5", " 25", " 75", " 0"},
+        Assert.Equal({" 37.5", " 62.5", " 50", " 50", " 62.5", " 25", " 75", " 0"},
                      Run(Function() {f._PaveThick_0, f._BaseThick_0, f._PaveThick_1, f._BaseThick_1, f._PaveThick_2, f._BaseThick_2, f._PaveThick_3, f._BaseThick_3}.Select(Function(t) t.Text).ToArray()))
         Assert.False(Run(Function() f._PaveThick_4.Visible))
 
