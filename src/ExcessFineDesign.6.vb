@@ -24,6 +24,7 @@ Partial Public Class ExcessFineDesign
                 OutputResults = Main.MdiChildren(Counti)
             End If
         Next
+        If OutputResults Is Nothing Then Exit Sub
         OutputResults.MdiParent = Main
 
         ' Removing and initializing the cells
@@ -203,11 +204,11 @@ Partial Public Class ExcessFineDesign
         Dim FileName As String = OutputResults.FpSpread1.Sheets("Project Info").Cells(10, 1).Text
 
         Dim MyStream As Stream = Nothing
-        ' File.Create overwrites any existing file at that path. The second argument is the buffer
-        ' size in bytes.
-        MyStream = File.Create(FileName, 2)
 
         Try
+            ' File.Create overwrites any existing file at that path. The second argument is the buffer
+            ' size in bytes.
+            MyStream = File.Create(FileName, 2)
             If MyStream IsNot Nothing Then
                 OutputResults.FpSpread1.Save(MyStream, False)
                 ' DataChanged is cleared only after Save returns without throwing, so a failed

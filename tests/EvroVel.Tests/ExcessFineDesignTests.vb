@@ -83,6 +83,11 @@ Public Class ExcessFineDesignTests
         Run(Sub() f._p200_1.Text = "12")
         Assert.Equal("PMax Exceeded!" & vbCr & vbCr & "The minimum depth for 12 % fines is  14 in." & vbCr & vbCr & "Maximum fines  10%", Messages.Last())
         Assert.Equal("10", Run(Function() f._p200_1.Text))
+
+        ' Generate Report with the workbook window closed leaves the form open.
+        Run(Sub() Child(Of EvroVel.TotalResults)("Workbook").Close())
+        Run(Sub() f.Button3.PerformClick())
+        Assert.NotNull(Child(Of EvroVel.ExcessFineDesign)("Excess Fine Design"))
     End Sub
 
 End Class
