@@ -283,6 +283,7 @@ Partial Public Class LCCACalc2
                 ' with 15 years, salvaged in 2050, leaves 15 - (2050 - 2040) = 5. Salvage must not
                 ' be row 0, because it reads row i - 1.
                 sngRemainLife = DataGridView1.Rows(i - 1).Cells(2).Value - (DataGridView1.Rows(i).Cells(1).Value - DataGridView1.Rows(i - 1).Cells(1).Value)
+                If sngRemainLife < 0 Then sngRemainLife = 0
             Else
                 sngRemainLife = DataGridView1.Rows(i).Cells(2).Value
             End If
