@@ -15,7 +15,7 @@ Partial Public Class LCCACalc2
     ''' Loads the LCCA sheet of the open results workbook into lccaSummary (one entry per scenario)
     ''' and lccaDetailedPlans (scenario, activity). Both arrays are used from index 1, and
     ''' gNoScenarios holds the scenario count. Exits early, leaving gNoScenarios at 0, when length
-    ''' or lane count is empty.
+    ''' or lane count is empty or not numeric.
     ''' </summary>
     Private Sub Retrieve_Scenarios()
         Dim gResultsForTotals As TotalResults
@@ -29,9 +29,9 @@ Partial Public Class LCCACalc2
         gNoScenarios = 0
 
         'check if Project Length is not null
-        If txtProjLength.Text = Nothing Then Exit Sub
+        If Not IsNumeric(txtProjLength.Text) Then Exit Sub
         gProjLength = txtProjLength.Text
-        If txtNoLanes.Text = Nothing Then Exit Sub
+        If Not IsNumeric(txtNoLanes.Text) Then Exit Sub
         gLanes = txtNoLanes.Text
 
         ' This area is length times lanes only, not the converted figure shown in txtProjArea, and
@@ -98,9 +98,10 @@ Partial Public Class LCCACalc2
         ' Detailed rows start four rows below the DETAILED CALCULATIONS marker (marker - 2 + 6).
         gSumRow = gActivityRow + 6
         gSpreadsheet = True
-        ' No early exit, so the range ends at the last row whose column 1 is empty, not the first.
+        ' The range ends at the last row whose column 1 is filled, so the blank separator rows
+        ' between scenarios stay inside it and the blank rows after the table stay out.
         For gLoopChild = gSumRow To gNoRows - 1
-            If gResultsForTotals.FpSpread1.Sheets("LCCA").Cells(gLoopChild, 1).Value = Nothing Then gActivityRow = gLoopChild
+            If gResultsForTotals.FpSpread1.Sheets("LCCA").Cells(gLoopChild, 1).Value <> Nothing Then gActivityRow = gLoopChild
         Next
         Do While gSpreadsheet = True
 
