@@ -133,8 +133,9 @@ Partial Public Class LCCACalc2
 
         Filename1 = DataDir & "\Data\SelectActivity.xml"
         ' OpenOrCreate creates an empty file if it is missing instead of failing here.
-        Dim fs1 As FileStream = File.Open(Filename1, FileMode.OpenOrCreate)
+        Dim fs1 As FileStream = Nothing
         Try
+            fs1 = File.Open(Filename1, FileMode.OpenOrCreate)
             If Not fs1 Is Nothing Then
                 frmSelectActivity.FpSpread1.Open(fs1)
             End If
