@@ -230,12 +230,11 @@ Partial Public Class LCCACalc2
             Array.Sort(rank_array)
 
             ' TotalNetValue was copied from the same Single npv, so the equality test matches
-            ' exactly. Setting ranknum to k1 stops at the first match, so with equal totals each
-            ' rank goes to the first alternative with that total and the later alternative keeps
-            ' Rank 0.
+            ' exactly. Setting ranknum to k1 stops at the first match not yet ranked, so equal
+            ' totals get consecutive ranks in alternative order.
             For j = 1 To k1
                 For ranknum = 1 To k1
-                    If lccaSummary(ranknum).TotalNetValue = rank_array(j) Then
+                    If lccaSummary(ranknum).TotalNetValue = rank_array(j) AndAlso lccaSummary(ranknum).Rank = 0 Then
                         lccaSummary(ranknum).Rank = j
                         ranknum = k1
                     End If
