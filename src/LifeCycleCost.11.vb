@@ -149,7 +149,7 @@ Partial Public Class LifeCycleCost
                 End If
             Next partialsheet
             'this puts the salvage values in the last column for each cash flow diagram   
-            FpSpread1.Sheets("Cash Flow").Cells(period + 1, (sheet * 3)).Value = "35s"
+            FpSpread1.Sheets("Cash Flow").Cells(period + 1, (sheet * 3)).Value = period & "s"
             'this gets the salvage value from each alternative form
             If sheet = 0 Then
                 FpSpread1.Sheets("Cash Flow").Cells(period + 1, (sheet * 3) + 1).Value = _
