@@ -264,8 +264,8 @@ Partial Public Class LifeCycleCost
         End If
 
         ' Alternative 2 is written only when NumAltCombo's selected item is 2 or more; the item is
-        ' compared late-bound. Columns for alternatives above the selected count are not written
-        ' here.
+        ' compared late-bound. Columns for alternatives above the selected count have rows 9–48
+        ' blanked instead.
         If NumAltCombo.SelectedItem >= 2 Then
             fm.FpSpread1.Sheets("LCCA").Cells(9, 2).Value = "Alternative 2"
             If YesNCRadio2.Checked = True Then
@@ -446,6 +446,10 @@ Partial Public Class LifeCycleCost
 
             End If
 
+        Else
+            For r As Integer = 9 To 48
+                fm.FpSpread1.Sheets("LCCA").Cells(r, 2).Value = ""
+            Next
         End If
         ' Column 3 uses the same layout and is written only when three or more alternatives are
         ' selected.
@@ -628,6 +632,10 @@ Partial Public Class LifeCycleCost
 
             End If
 
+        Else
+            For r As Integer = 9 To 48
+                fm.FpSpread1.Sheets("LCCA").Cells(r, 3).Value = ""
+            Next
         End If
         ' Column 4 uses the same layout and is written only when four or more alternatives are
         ' selected.
@@ -810,6 +818,10 @@ Partial Public Class LifeCycleCost
 
             End If
 
+        Else
+            For r As Integer = 9 To 48
+                fm.FpSpread1.Sheets("LCCA").Cells(r, 4).Value = ""
+            Next
         End If
         ' Column 5 uses the same layout and is written only when all five alternatives are
         ' selected.
@@ -990,6 +1002,10 @@ Partial Public Class LifeCycleCost
                 fm.FpSpread1.Sheets("LCCA").Cells(47, 5).Value = A5M5AdminTxt.Text
                 fm.FpSpread1.Sheets("LCCA").Cells(48, 5).Value = A5M5TrafficTxt.Text
             End If
+        Else
+            For r As Integer = 9 To 48
+                fm.FpSpread1.Sheets("LCCA").Cells(r, 5).Value = ""
+            Next
         End If
         Dim totsheets As Integer
         ' This counts the sheets of this form's own spread, not the workbook's. With a single
