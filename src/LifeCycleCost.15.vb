@@ -577,9 +577,9 @@ Partial Public Class LifeCycleCost
         Dim path As String
         path = TotalResults.FpSpread1.Sheets("Project Info").Cells(10, 1).Text
         Dim fs As Stream = Nothing
-        ' File.Create replaces any existing file at this path.
-        fs = File.Create(path, 2)
         Try
+            ' File.Create replaces any existing file at this path.
+            fs = File.Create(path, 2)
             If Not (fs Is Nothing) Then
                 TotalResults.FpSpread1.Save(fs, False)
                 TotalResults.DataChanged = False
