@@ -91,6 +91,7 @@ Partial Public Class LifeCycleCost
             MessageBox.Show("Alternative 2 new construction traffic control cost is not entered correctly")
             Exit Sub
         End Try
+        LCCADataChanged = True
     End Sub
 
     ''' <summary>
@@ -141,7 +142,9 @@ Partial Public Class LifeCycleCost
             SavageTxt1.Text = Format(num1, "#,0.")
         Catch ex As Exception
             MessageBox.Show("Alternative 1 salvage cost is not entered correctly")
+            Exit Sub
         End Try
+        LCCADataChanged = True
     End Sub
 
     ''' <summary>
@@ -672,7 +675,9 @@ Partial Public Class LifeCycleCost
             A1M5AdminTxt.Text = Format(num1, "#,0.")
         Catch ex As Exception
             MessageBox.Show("Alternative 1 Activity 5 engr & admin cost is not entered correctly")
+            Exit Sub
         End Try
+        LCCADataChanged = True
 
     End Sub
 
