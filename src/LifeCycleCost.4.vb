@@ -54,6 +54,11 @@ Partial Public Class LifeCycleCost
         End Try
 
         'check lanes
+        If LanesCombo.SelectedItem Is Nothing Then
+            MessageBox.Show("Number of lanes is not selected correctly")
+            CheckDataEntryCorrect = False
+            Exit Function
+        End If
         Try
             ' The selected combo item is converted rather than typed text, so the item's own type
             ' decides whether it converts.
