@@ -252,7 +252,7 @@ Partial Public Class LifeCycleCost
             Next
             ' The salvage row is 3 + period, directly below the last year row at 2 + period. It
             ' lies outside the zeroing loop and is written only here.
-            FpSpread1.Sheets("Alternative 1").Cells(3 + period, 0).Text = 35
+            FpSpread1.Sheets("Alternative 1").Cells(3 + period, 0).Text = period
             FpSpread1.Sheets("Alternative 1").Cells(3 + period, 1).Text = "Salvage" & vbCrLf & "Cost"
             ' Salvage is written negative so it offsets costs in the totals. Math.Round with no
             ' digits rounds halves to the nearest even whole number, so 2.5 becomes 2.
@@ -346,7 +346,7 @@ Partial Public Class LifeCycleCost
                 NPVTotalUserCostbyYear = NPVTotalUserCostbyYear + (Convert.ToSingle(FpSpread1.Sheets("Alternative 2").Cells(2 + j, 9).Value) / (1 + IntRate) ^ (j - 1))
                 NPVTotalAgencyCostbyYear = NPVTotalAgencyCostbyYear + (Convert.ToSingle(FpSpread1.Sheets("Alternative 2").Cells(2 + j, 11).Value))
             Next
-            FpSpread1.Sheets("Alternative 2").Cells(3 + period, 0).Text = 35
+            FpSpread1.Sheets("Alternative 2").Cells(3 + period, 0).Text = period
             FpSpread1.Sheets("Alternative 2").Cells(3 + period, 1).Text = "Salvage" & vbCrLf & "Cost"
             FpSpread1.Sheets("Alternative 2").Cells(3 + period, 8).Text = Math.Round(SavageCost * (-1))
             FpSpread1.Sheets("Alternative 2").Cells(3 + period, 10).Text = Math.Round(SavageCost * (-1))
@@ -431,7 +431,7 @@ Partial Public Class LifeCycleCost
                 NPVTotalUserCostbyYear = NPVTotalUserCostbyYear + (Convert.ToSingle(FpSpread1.Sheets("Alternative 3").Cells(2 + j, 9).Value) / (1 + IntRate) ^ (j - 1))
                 NPVTotalAgencyCostbyYear = NPVTotalAgencyCostbyYear + (Convert.ToSingle(FpSpread1.Sheets("Alternative 3").Cells(2 + j, 11).Value))
             Next
-            FpSpread1.Sheets("Alternative 3").Cells(3 + period, 0).Text = 35
+            FpSpread1.Sheets("Alternative 3").Cells(3 + period, 0).Text = period
             FpSpread1.Sheets("Alternative 3").Cells(3 + period, 1).Text = "Salvage" & vbCrLf & "Cost"
             FpSpread1.Sheets("Alternative 3").Cells(3 + period, 8).Text = Math.Round(SavageCost * (-1))
             FpSpread1.Sheets("Alternative 3").Cells(3 + period, 10).Text = Math.Round(SavageCost * (-1))
@@ -516,7 +516,7 @@ Partial Public Class LifeCycleCost
                 NPVTotalUserCostbyYear = NPVTotalUserCostbyYear + (Convert.ToSingle(FpSpread1.Sheets("Alternative 4").Cells(2 + j, 9).Value) / (1 + IntRate) ^ (j - 1))
                 NPVTotalAgencyCostbyYear = NPVTotalAgencyCostbyYear + (Convert.ToSingle(FpSpread1.Sheets("Alternative 4").Cells(2 + j, 11).Value))
             Next
-            FpSpread1.Sheets("Alternative 4").Cells(3 + period, 0).Text = 35
+            FpSpread1.Sheets("Alternative 4").Cells(3 + period, 0).Text = period
             FpSpread1.Sheets("Alternative 4").Cells(3 + period, 1).Text = "Salvage" & vbCrLf & "Cost"
             FpSpread1.Sheets("Alternative 4").Cells(3 + period, 8).Text = Math.Round(SavageCost * (-1))
             FpSpread1.Sheets("Alternative 4").Cells(3 + period, 10).Text = Math.Round(SavageCost * (-1))
@@ -602,7 +602,7 @@ Partial Public Class LifeCycleCost
                 NPVTotalAgencyCostbyYear = NPVTotalAgencyCostbyYear + (Convert.ToSingle(FpSpread1.Sheets("Alternative 5").Cells(2 + j, 11).Value))
 
             Next
-            FpSpread1.Sheets("Alternative 5").Cells(3 + period, 0).Text = 35
+            FpSpread1.Sheets("Alternative 5").Cells(3 + period, 0).Text = period
             FpSpread1.Sheets("Alternative 5").Cells(3 + period, 1).Text = "Salvage" & vbCrLf & "Cost"
             FpSpread1.Sheets("Alternative 5").Cells(3 + period, 8).Text = Math.Round(SavageCost * (-1))
             FpSpread1.Sheets("Alternative 5").Cells(3 + period, 10).Text = Math.Round(SavageCost * (-1))
