@@ -17,9 +17,9 @@ Partial Public Class LifeCycleCost
             End If
         Next ChildIndex
 
-        ' Rows 8-57 and columns 8-27 are cleared first so rows left by an earlier, longer run do
+        ' Rows 8-57 and columns 8-37 are cleared first so rows left by an earlier, longer run do
         ' not remain under the new results.
-        LCWorkbook.FpSpread1.Sheets("LCCA").ClearRange(8, 8, 50, 20, False)
+        LCWorkbook.FpSpread1.Sheets("LCCA").ClearRange(8, 8, 50, 30, False)
 
         Dim Discount As Double
         ' This turns a percentage into a growth factor, e.g. 4 becomes 1.04, so a cost of 1000 in
@@ -103,14 +103,14 @@ Partial Public Class LifeCycleCost
                 End If
             Next Year
 
-            ' The salvage value is read from the year-35 row and discounted over 35 years whatever
-            ' Period is.
+            ' The salvage value is read from the last year's row and discounted over the
+            ' analysis period.
             Dim SalvageValue As Double = Math.Round(Convert.ToDouble( _
-                FpSpread1.Sheets(SheetTitle).Cells(38, 8).Text) / (Discount ^ 35))
-            LCWorkbook.FpSpread1.Sheets("LCCA").Cells(10 + XRow, Alt * 6 + 8).Text = 35
+                FpSpread1.Sheets(SheetTitle).Cells(3 + Period, 8).Text) / (Discount ^ Period))
+            LCWorkbook.FpSpread1.Sheets("LCCA").Cells(10 + XRow, Alt * 6 + 8).Text = Period
             LCWorkbook.FpSpread1.Sheets("LCCA").Cells(10 + XRow, Alt * 6 + 9).Text = "Salvage Cost"
             LCWorkbook.FpSpread1.Sheets("LCCA").Cells(10 + XRow, Alt * 6 + 10).Text = _
-                FpSpread1.Sheets(SheetTitle).Cells(38, 8).Text
+                FpSpread1.Sheets(SheetTitle).Cells(3 + Period, 8).Text
             LCWorkbook.FpSpread1.Sheets("LCCA").Cells(10 + XRow, Alt * 6 + 11).Text = _
                 Format(SalvageValue, "#,0.")
             ' The sums row sits one row below salvage, and NPV one row below that.
