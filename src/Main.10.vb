@@ -51,6 +51,7 @@ Partial Public Class Main
                 Catch Ex As Exception
                     MessageBox.Show("Cannot save file to the location. Original error: " & Ex.Message)
                     Me.Cursor = Cursors.Default
+                    Exit Sub
                 Finally
                     ' Check this again, since we need to make sure we didn't throw an exception on open.
                     If (myStream IsNot Nothing) Then
@@ -75,8 +76,8 @@ Partial Public Class Main
                 ' written below. Anything they put into the workbook therefore ends up in the
                 ' copy.
                 For j = 0 To MdiChildren.Count - 1
-                    ' A failure on one form is swallowed, and the loop goes on with the remaining
-                    ' windows.
+                    ' A failure while saving one form stops the copy, so no form is closed with
+                    ' unsaved changes.
                     Try
                         If Mid(MdiChildren(j).Text, 1, 4) = "ESAL" Then
                             Dim mESAL As ESALCalculation
@@ -92,8 +93,10 @@ Partial Public Class Main
                                 mESAL.ESALDataChangedfromMain = False
                             End If
                         End If
-                    Catch
-                        ''don't do anything
+                    Catch ex As Exception
+                        MessageBox.Show("Cannot save ESAL data. Original error: " & ex.Message)
+                        Me.Cursor = Cursors.Default
+                        Exit Sub
                     End Try
                 Next
 
@@ -173,6 +176,7 @@ Partial Public Class Main
                                 Catch Ex As Exception
                                     MessageBox.Show("Cannot save file to disk. Original error: " & Ex.Message)
                                     Me.Cursor = Cursors.Default
+                                    Exit Sub
                                 Finally
                                     ' Check this again, since we need to make sure we didn't throw an exception on open.
                                     If (myStream IsNot Nothing) Then
@@ -189,6 +193,7 @@ Partial Public Class Main
                                 Catch Ex As Exception
                                     MessageBox.Show("Cannot save file to disk. Original error: " & Ex.Message)
                                     Me.Cursor = Cursors.Default
+                                    Exit Sub
                                 Finally
                                     ' Check this again, since we need to make sure we didn't throw an exception on open.
                                     If (myStream IsNot Nothing) Then
@@ -197,13 +202,15 @@ Partial Public Class Main
                                 End Try
                             End If
                         End If
-                    Catch
+                    Catch ex As Exception
+                        MessageBox.Show("Cannot save file to disk. Original error: " & ex.Message)
+                        Me.Cursor = Cursors.Default
+                        Exit Sub
                     End Try
                 Next
             End If
             ' The count was taken before the save loops. Closing runs from the highest index down
-            ' so the lower indices stay valid. With more than four children none are closed, and
-            ' the workbook check further down then stops the reopen.
+            ' so the lower indices stay valid.
             If i = 4 Then        'close all opened windows
                 MdiChildren(3).Close()
                 MdiChildren(2).Close()
@@ -218,6 +225,10 @@ Partial Public Class Main
                 MdiChildren(0).Close()
             ElseIf i = 1 Then
                 MdiChildren(0).Close()
+            ElseIf i > 4 Then
+                For k As Integer = i - 1 To 0 Step -1
+                    MdiChildren(k).Close()
+                Next
             ElseIf i = 0 Then
 
             End If
@@ -284,6 +295,9 @@ Partial Public Class Main
                 End If
             Catch Ex As Exception
                 MessageBox.Show("Cannot read file from disk. Original error: " & Ex.Message)
+                oParentForm.Close()
+                Me.Cursor = Cursors.Default
+                Exit Sub
             Finally
                 ' Check this again, since we need to make sure we didn't throw an exception on open.
                 If (myStream2 IsNot Nothing) Then
