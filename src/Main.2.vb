@@ -187,8 +187,8 @@ Partial Public Class Main
                 SimpDesign.FpSpread1.Sheets("Mechanistic").Cells(7, 1).Value = Mech.SummerPTxt.Text          'Summer Percent
                 SimpDesign.FpSpread1.Sheets("Mechanistic").Cells(8, 1).Value = Mech.FallPTxt.Text          'Fall Percent
                 SimpDesign.FpSpread1.Sheets("Mechanistic").Cells(9, 1).Value = Mech.WinterPTxt.Text          'Winter Percent
-                SimpDesign.FpSpread1.Sheets("Mechanistic").Cells(10, 1).Value = Convert.ToDouble(Mech.SpringPTxt.Text) _
-                + Convert.ToDouble(Mech.SummerPTxt.Text) + Convert.ToDouble(Mech.FallPTxt.Text) + Convert.ToDouble(Mech.WinterPTxt.Text)
+                SimpDesign.FpSpread1.Sheets("Mechanistic").Cells(10, 1).Value = ParseOrZero(Mech.SpringPTxt.Text) _
+                + ParseOrZero(Mech.SummerPTxt.Text) + ParseOrZero(Mech.FallPTxt.Text) + ParseOrZero(Mech.WinterPTxt.Text)
                 ' Layer blocks are 5 rows apart. Layer n has its name in row 15+5(n-1) and its
                 ' thickness in row 14+5(n-1), with the label in column 0 and the value in column
                 ' 1. Example: layer 3 uses rows 25 and 24.
@@ -278,9 +278,9 @@ Partial Public Class Main
                 Else
                 End If
                 If Mech.TAI4CkBx.Checked = True Then
-                    SimpDesign.FpSpread1.Sheets("Mechanistic").Cells(28, 4).Value = Mech.A3AirTxt.Text
-                    SimpDesign.FpSpread1.Sheets("Mechanistic").Cells(29, 4).Value = Mech.A3AspTxt.Text
-                    SimpDesign.FpSpread1.Sheets("Mechanistic").Cells(30, 4).Value = Mech.A3DenTxt.Text
+                    SimpDesign.FpSpread1.Sheets("Mechanistic").Cells(28, 4).Value = Mech.A4AirTxt.Text
+                    SimpDesign.FpSpread1.Sheets("Mechanistic").Cells(29, 4).Value = Mech.A4AspTxt.Text
+                    SimpDesign.FpSpread1.Sheets("Mechanistic").Cells(30, 4).Value = Mech.A4DenTxt.Text
                     SimpDesign.FpSpread1.Sheets("Mechanistic").Cells(31, 1).Value = "Yes"      'Is TAI Used
                     If Mech.UnitType1.Checked = True Then
                         SimpDesign.FpSpread1.Sheets("Mechanistic").Cells(30, 3).Value = "Density (kg/m3)"
@@ -343,6 +343,12 @@ Partial Public Class Main
         Next
 
     End Sub
+
+    Private Function ParseOrZero(ByVal text As String) As Double
+        Dim value As Double
+        If Double.TryParse(text, value) Then Return value
+        Return 0
+    End Function
 
 #End Region
 
