@@ -352,14 +352,18 @@ Partial Public Class Main
                         st.FpSpread1.Sheets.Item("LCCA").Cells(43, 1).Value = LCCA.A1M5Desc.Text
                         st.FpSpread1.Sheets.Item("LCCA").Cells(44, 1).Value = LCCA.A1M5UnitCostTxt.Text
                         st.FpSpread1.Sheets.Item("LCCA").Cells(45, 1).Value = LCCA.A1M5NumWorkDaysTxt.Text
-                        st.FpSpread1.Sheets.Item("LCCA").Cells(46, 1).Value = Math.Round(Convert.ToDouble(Val(LCCA.A1M5UnitCostTxt.Text)) * Convert.ToDouble(Val(LCCA.TotTreatAreaTxt.Text)), 0)
+                        If LCCA.A1M5UnitCostTxt.Text <> Nothing And LCCA.TotTreatAreaTxt.Text <> Nothing Then
+                            st.FpSpread1.Sheets.Item("LCCA").Cells(46, 1).Value = Math.Round(Convert.ToDouble(Val(LCCA.A1M5UnitCostTxt.Text)) * Convert.ToDouble(Val(LCCA.TotTreatAreaTxt.Text)), 0)
+                        Else
+                            st.FpSpread1.Sheets.Item("LCCA").Cells(46, 1).Value = ""
+                        End If
                         st.FpSpread1.Sheets.Item("LCCA").Cells(47, 1).Value = LCCA.A1M5AdminTxt.Text
                         st.FpSpread1.Sheets.Item("LCCA").Cells(48, 1).Value = LCCA.A1M5TrafficTxt.Text
 
                     End If
 
 
-                    If LCCA.NumAltCombo.SelectedItem = 2 Then
+                    If LCCA.NumAltCombo.SelectedItem >= 2 Then
                         ' Alternative 2 goes in column 2. It uses the same row layout as column 1
                         ' and reads from the controls numbered 2 and prefixed A2.
                         st.FpSpread1.Sheets.Item("LCCA").Cells(9, 2).Value = "Alternative 2"
@@ -618,7 +622,8 @@ Partial Public Class Main
 
                         End If
 
-                    ElseIf LCCA.NumAltCombo.SelectedItem = 3 Then
+                    End If
+                    If LCCA.NumAltCombo.SelectedItem >= 3 Then
                         ' Alternative 3 goes in column 3, with the same row layout and the
                         ' controls numbered 3 and prefixed A3.
                         st.FpSpread1.Sheets.Item("LCCA").Cells(9, 3).Value = "Alternative 3"
@@ -874,7 +879,8 @@ Partial Public Class Main
 
                         End If
 
-                    ElseIf LCCA.NumAltCombo.SelectedItem = 4 Then
+                    End If
+                    If LCCA.NumAltCombo.SelectedItem >= 4 Then
                         ' Alternative 4 goes in column 4, with the same row layout and the
                         ' controls numbered 4 and prefixed A4.
                         st.FpSpread1.Sheets.Item("LCCA").Cells(9, 4).Value = "Alternative 4"
@@ -956,7 +962,11 @@ Partial Public Class Main
                             st.FpSpread1.Sheets.Item("LCCA").Cells(25, 4).Value = LCCA.A4M2Desc.Text
                             st.FpSpread1.Sheets.Item("LCCA").Cells(26, 4).Value = LCCA.A4M2UnitCostTxt.Text
                             st.FpSpread1.Sheets.Item("LCCA").Cells(27, 4).Value = LCCA.A4M2NumWorkDaysTxt.Text
-                            st.FpSpread1.Sheets.Item("LCCA").Cells(28, 4).Value = Math.Round(Convert.ToDouble(Val(LCCA.A4M2UnitCostTxt.Text)) * Convert.ToDouble(Val(LCCA.TotTreatAreaTxt.Text)), 0)
+                            If LCCA.A4M2UnitCostTxt.Text <> Nothing And LCCA.TotTreatAreaTxt.Text <> Nothing Then
+                                st.FpSpread1.Sheets.Item("LCCA").Cells(28, 4).Value = Math.Round(Convert.ToDouble(Val(LCCA.A4M2UnitCostTxt.Text)) * Convert.ToDouble(Val(LCCA.TotTreatAreaTxt.Text)), 0)
+                            Else
+                                st.FpSpread1.Sheets.Item("LCCA").Cells(28, 4).Value = ""
+                            End If
                             st.FpSpread1.Sheets.Item("LCCA").Cells(29, 4).Value = LCCA.A4M2AdminTxt.Text
                             st.FpSpread1.Sheets.Item("LCCA").Cells(30, 4).Value = LCCA.A4M2TrafficTxt.Text
                             st.FpSpread1.Sheets.Item("LCCA").Cells(31, 4).Value = ""
@@ -1128,7 +1138,8 @@ Partial Public Class Main
 
                         End If
 
-                    ElseIf LCCA.NumAltCombo.SelectedItem = 5 Then
+                    End If
+                    If LCCA.NumAltCombo.SelectedItem >= 5 Then
                         ' Alternative 5 goes in column 5, with the same row layout and the
                         ' controls numbered 5 and prefixed A5.
                         st.FpSpread1.Sheets.Item("LCCA").Cells(9, 5).Value = "Alternative 5"
@@ -1401,17 +1412,17 @@ Partial Public Class Main
                     ' Example: for a 15-character cell text whose first 11 characters are
                     ' "n5.5-93.2-b", Mid keeps those 11 characters and the file is
                     ' "n5.5-93.2-b-lcca.xml". A text of exactly four characters gives "-lcca.xml".
-                    ' A shorter text makes the length negative, Mid throws an ArgumentException,
-                    ' and because this line is outside the Try below, the exception leaves the
-                    ' function. A name with no directory is resolved against the process's current
+                    ' A shorter text makes the length negative and Mid throws an ArgumentException;
+                    ' the name is built inside the Try below, so that exception is reported there.
+                    ' A name with no directory is resolved against the process's current
                     ' directory.
-                    f = Mid(st.FpSpread1.Sheets.Item("Project Info").Cells(10, 1).Text, 1, y - 4) & "-lcca.xml"  'creates name like n5.5-93.2-b-lcca.xml
 
                     ' The stream starts as Nothing so that the Finally block can tell whether
                     ' File.Create ever returned one.
                     Dim thisStream As System.IO.Stream
                     thisStream = Nothing
                     Try
+                        f = Mid(st.FpSpread1.Sheets.Item("Project Info").Cells(10, 1).Text, 1, y - 4) & "-lcca.xml"  'creates name like n5.5-93.2-b-lcca.xml
 
                         ' File.Create replaces an existing file of the same name without asking.
                         thisStream = System.IO.File.Create(f, IO.FileMode.Create)
