@@ -210,8 +210,8 @@ Partial Public Class Main
 
             If SaveFileDialog1.ShowDialog() = System.Windows.Forms.DialogResult.OK Then
                 Try
-                    ' OpenFile creates or truncates the chosen file. A cancelled dialog skips the
-                    ' save, and LCCAFileLoc stays unset for step 4.
+                    ' OpenFile creates or truncates the chosen file. A cancelled dialog ends the
+                    ' handler before step 2.
                     myStream = SaveFileDialog1.OpenFile()
 
                     If Not (myStream Is Nothing) Then
@@ -228,6 +228,7 @@ Partial Public Class Main
                     MessageBox.Show("Cannot save file to the location. Original error: " & Ex.Message)
                     'If the save has an error, message is given, then cursor is set back
                     Me.Cursor = Cursors.Default
+                    Exit Sub
                 Finally
                     ' Check this again, since we need to make sure we didn't throw an exception on open.
                     If (Not (myStream Is Nothing)) Then
@@ -236,6 +237,9 @@ Partial Public Class Main
 
                 End Try
 
+            Else
+                Me.Cursor = Cursors.Default
+                Exit Sub
             End If
 
             '2: prompt to save data entry windows on main (opened MDI form windows)
@@ -257,8 +261,8 @@ Partial Public Class Main
 
                 'ESAL items
                 For k As Integer = 0 To MdiChildren.Count - 1
-                    ' Errors for one window are swallowed, so the remaining windows are still
-                    ' processed.
+                    ' An error while saving one window stops the save, so no window is closed with
+                    ' unsaved changes.
                     Try
                         If Mid(MdiChildren(k).Text, 1, 4) = "ESAL" Then
                             Dim fm1 As ESALCalculation = DirectCast(MdiChildren(k), ESALCalculation)
@@ -279,6 +283,9 @@ Partial Public Class Main
                         End If
 
                     Catch ex As Exception
+                        MessageBox.Show("Cannot save ESAL data. Original error: " & ex.Message)
+                        Me.Cursor = Cursors.Default
+                        Exit Sub
                     End Try
                 Next
 
@@ -377,6 +384,7 @@ Partial Public Class Main
 
                                     'If second "Save" has an error, message is given, then cursor is set back
                                     Me.Cursor = Cursors.Default
+                                    Exit Sub
                                 Finally
                                     ' Check this again, since we need to make sure we didn't throw an exception on open.
                                     If (Not (ReportFileStream Is Nothing)) Then
@@ -402,6 +410,7 @@ Partial Public Class Main
 
                                     'If second "Save" has an error, message is given, then cursor is set back
                                     Me.Cursor = Cursors.Default
+                                    Exit Sub
 
                                 Finally
                                     ' Check this again, since we need to make sure we didn't throw an exception on open.
@@ -415,7 +424,9 @@ Partial Public Class Main
                         End If
 
                     Catch ex As Exception
-
+                        MessageBox.Show("Cannot save file to disk. Original error: " & ex.Message)
+                        Me.Cursor = Cursors.Default
+                        Exit Sub
                     End Try
                 Next
 
@@ -423,7 +434,12 @@ Partial Public Class Main
 
             '3: close the data entry windows without losing current changes
 
-            If myMDIformwindows = 4 Then
+            If myMDIformwindows > 4 Then
+                For k As Integer = MdiChildren.Count - 1 To 0 Step -1
+                    MdiChildren(k).Close()
+                Next
+
+            ElseIf myMDIformwindows = 4 Then
                 ' Windows are closed from the highest index down because closing a child removes
                 ' it from MdiChildren and shifts the later entries. Closing index 0 first would
                 ' make index 3 go out of range on a four-window screen.
@@ -533,6 +549,9 @@ Partial Public Class Main
                 End If
             Catch Ex As Exception
                 MessageBox.Show("Cannot read file from disk. Original error: " & Ex.Message)
+                myResults.Close()
+                Me.Cursor = Cursors.Default
+                Exit Sub
 
             Finally
                 ' Check this again, since we need to make sure we didn't throw an exception on open.
