@@ -132,8 +132,8 @@ Partial Public Class Main
             Dim frmWorkbook2 As TotalResults
             Me.Cursor = Cursors.WaitCursor
             For i As Integer = 0 To MdiChildren.Count - 1
-                ' The empty Catch means a failed cast or save on one form moves on to the next
-                ' without a message.
+                ' A failed save stops Close All with a message, so no form is closed with unsaved
+                ' changes.
                 Try
 
                     ' ESAL forms are handled first, on their own, before any workbook is written.
@@ -151,8 +151,10 @@ Partial Public Class Main
                             frmESAL2.ESALDataChangedFromMain = False
                         End If
                     End If
-                Catch
-
+                Catch ex As Exception
+                    MessageBox.Show("Cannot save ESAL data. Original error: " & ex.Message)
+                    Me.Cursor = Cursors.Default
+                    Exit Sub
                 End Try
             Next
 
@@ -226,12 +228,11 @@ Partial Public Class Main
                         ' zero-based row 10, column 1.
                         Dim myFullPath As String = frmWorkbook2.FpSpread1.Sheets("Project Info").Cells(10, 1).Text
                         Dim myStream As Stream = Nothing
-                        ' The file at this path is created or truncated here, before the answer is
-                        ' checked. The workbook is then written in both branches, so answering No
-                        ' still rewrites it.
-                        myStream = System.IO.File.Create(myFullPath, 2)
+                        ' The file at this path is created or truncated only when the answer is
+                        ' Yes. Answering No leaves the file as it is.
                         If ans = DialogResult.Yes Then
                             Try
+                                myStream = System.IO.File.Create(myFullPath, 2)
                                 If (myStream IsNot Nothing) Then
                                     frmWorkbook2.FpSpread1.Save(myStream, False)
                                     ' Both changed flags are cleared only after the save succeeds.
@@ -242,12 +243,15 @@ Partial Public Class Main
                             Catch Ex As Exception
                                 MessageBox.Show("Cannot save file to disk. Original error: " & Ex.Message)
                                 Me.Cursor = Cursors.Default
+                                Exit Sub
                             Finally
                                 If (myStream IsNot Nothing) Then
                                     myStream.Close()
                                 End If
                             End Try
                         Else
+                            frmWorkbook2.DataChanged = False
+                            frmWorkbook2.DataChangedfromMain = False
                             Try
                                 If (myStream IsNot Nothing) Then
                                     frmWorkbook2.FpSpread1.Save(myStream, False)
@@ -332,8 +336,8 @@ Partial Public Class Main
                         Dim myStream As Stream = Nothing
                         ' This overwrites the file at the path stored in Project Info row 10,
                         ' column 1.
-                        myStream = System.IO.File.Create(myFullPath, 2)
                         Try
+                            myStream = System.IO.File.Create(myFullPath, 2)
                             If (myStream IsNot Nothing) Then
                                 frmWorkbook2.FpSpread1.Save(myStream, False)
                                 ' Only DataChanged is cleared here. DataChangedfromMain is left as
@@ -397,20 +401,23 @@ Partial Public Class Main
         Dim frmWorkbook2 As TotalResults
 
         For i = 0 To MdiChildren.Count - 1
-            If Mid(MdiChildren(i).Text, 1, 4) = "LCCAaux" Then
+            If Mid(MdiChildren(i).Text, 1, 7) = "LCCAaux" Then
                 Exit Sub
             End If
         Next
 
 
         Me.Cursor = Cursors.WaitCursor
-        ' A Workbook form must be open, or frmWorkbook2 stays Nothing and the caption below fails.
-        ' If several are open, the last one found is used.
+        ' Without a Workbook form nothing opens. If several are open, the last one found is used.
         For i = 0 To MdiChildren.Count - 1
             If Mid(MdiChildren(i).Text, 1, 8) = "Workbook" Then
                 frmWorkbook2 = MdiChildren(i)
             End If
         Next
+        If frmWorkbook2 Is Nothing Then
+            Me.Cursor = Cursors.Default
+            Exit Sub
+        End If
 
         Dim lccaForm As New LCCACalc2
         lccaForm.MdiParent = Me
