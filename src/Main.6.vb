@@ -36,6 +36,10 @@ Partial Public Class Main
                 Frm = MdiChildren(i)
             End If
         Next i
+        If Frm Is Nothing Then
+            Me.Cursor = Cursors.Default
+            Exit Sub
+        End If
 
         Dim FillForm As New ESALCalculation
         FillForm.MdiParent = Me
