@@ -38,6 +38,9 @@ Partial Public Class Main
                 TR_ = Me.MdiChildren(ct1)
             End If
         Next
+        If TR_ Is Nothing Then
+            Exit Sub
+        End If
 
         Dim MF As New MechanisticDesign()
         MF.MdiParent = Me
