@@ -12,6 +12,7 @@ Partial Public Class Main
                 frm = Me.MdiChildren(index)
             End If
         Next
+        If frm Is Nothing Then Exit Sub
         frm.MdiParent = Me
         ' An empty cell at row 15 of the Mechanistic sheet is taken to mean the analysis has not
         ' run.
@@ -66,6 +67,7 @@ Partial Public Class Main
                     TotalResults = Me.MdiChildren(index1)
                 End If
             Next
+            If TotalResults Is Nothing Then Exit Sub
 
             ProjectData = New BasicProjectData
             ProjectData.MdiParent = Me
