@@ -85,8 +85,8 @@ Partial Public Class Main
                 ' in the workbook.
                 Dim Save1 As String = LocalResultsForm.FpSpread1.Sheets("Project Info").Cells(10, 1).Text
                 Dim NewStream1 As System.IO.Stream = Nothing
-                NewStream1 = File.Create(Save1, FileMode.Create)
                 Try
+                    NewStream1 = File.Create(Save1, FileMode.Create)
                     If Not (NewStream1 Is Nothing) Then
                         LocalResultsForm.FpSpread1.Save(NewStream1, False)
                         LocalResultsForm.DataChanged = False
@@ -134,6 +134,10 @@ Partial Public Class Main
                     LocalResultsForm = MdiChildren(x)
                 End If
             Next
+            If LocalResultsForm Is Nothing Then
+                Me.Cursor = Cursors.Default
+                Exit Function
+            End If
 
             '====== Save the current data in a general spreadsheet format.
             '====== Create local file stream based on a locally stored path in the spreadsheet.
@@ -271,10 +275,6 @@ Partial Public Class Main
                     '====== Create local file stream based on a locally stored path in the spreadsheet.
                     Dim Save As String = LocalResultsForm.FpSpread1.Sheets("Project Info").Cells(10, 1).Text
                     Dim NewStream As System.IO.Stream = Nothing
-                    ' The file is created, replacing any existing one, before the LCCA entry is
-                    ' copied in. The save itself runs after that copy, so the written file
-                    ' includes the entry.
-                    NewStream = File.Create(Save, FileMode.Create)
 
                     If Mid(ActiveMdiChild.Text, 1, 19) = "Life Cycle Analysis" Then
                         Dim NewLCCAForm As LifeCycleCost = ActiveMdiChild
@@ -291,6 +291,9 @@ Partial Public Class Main
                     End If
 
                     Try
+                        ' The file is created, replacing any existing one, after the LCCA entry is
+                        ' copied in, so the written file includes the entry.
+                        NewStream = File.Create(Save, FileMode.Create)
 
                         ' Make sure the stream is not null before writing to it.
                         If Not (NewStream Is Nothing) Then
@@ -320,12 +323,15 @@ Partial Public Class Main
     ''' window is active. The values go into the last Workbook window found.
     ''' </summary>
     Private Sub SaveExcessFineEntry()
-        Dim NewResultsForm As TotalResults
+        Dim NewResultsForm As TotalResults = Nothing
         For x = 0 To Me.MdiChildren.Count - 1
             If (Mid(MdiChildren(x).Text, 1, 8) = "Workbook") Then
                 NewResultsForm = MdiChildren(x)
             End If
         Next
+        If NewResultsForm Is Nothing Then
+            Exit Sub
+        End If
         NewResultsForm.MdiParent = Me
         Dim NewExcessFineForm As ExcessFineDesign = ActiveMdiChild
 
