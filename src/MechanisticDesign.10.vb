@@ -108,10 +108,10 @@ Partial Public Class MechanisticDesign
             Exit Function
         End Try
 
-        ' The test is exact Double equality with no tolerance, so the shares must add to exactly
+        ' The test allows only a tiny tolerance for Double rounding, so the shares must add to
         ' 100. For example, three seasons at 30 give 90 and fail. This failure does not exit, so
         ' the later checks still run and may show more messages before False is returned.
-        If dbl_SeasonSum <> 100 Then
+        If Abs(dbl_SeasonSum - 100) > 0.000000001 Then
             Windows.Forms.MessageBox.Show("The Season % numbers do not add up to 100%")
             bol_CheckDataEntryCorrect = False
         Else
@@ -427,10 +427,9 @@ Partial Public Class MechanisticDesign
                     L3ThickTxt.Text = 0
                 Case 4
                     L4ThickTxt.Text = 0
-                ' Case Else covers both a count of 5 and a count of 0. When no layer is named at
-                ' all, layer #5's thickness box receives "0". Layer #1 then stops the check for a
-                ' missing name, and that filled box would also make layer #5 count as entered.
-                Case Else
+                ' A count of 0 writes nothing. When no layer is named at all, layer #1 then stops
+                ' the check for a missing name.
+                Case 5
                     L5ThickTxt.Text = 0
             End Select
 
