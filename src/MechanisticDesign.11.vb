@@ -225,6 +225,7 @@ Partial Public Class MechanisticDesign
 
         Next intChildren
 
+        If XLSFile Is Nothing Then Exit Sub
         XLSFile.MdiParent = Main
 
         ' FarPoint cell indices are zero-based (row, column) on the sheet named "ESAL". "#,###"
@@ -387,106 +388,106 @@ Partial Public Class MechanisticDesign
         End If
     End Sub
     ''' <summary>
-    ''' Two decimals, digits grouped: "0.3" becomes "0.30". FormatNumber throws on text that is not
-    ''' a number, and this handler has no Try, so that exception leaves the handler.
+    ''' Two decimals, digits grouped: "0.3" becomes "0.30". Text that is not a number is left as
+    ''' typed.
     ''' </summary>
     Private Sub L1SprPTxt_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles L1SprPTxt.Leave
-        If L1SprPTxt.Text <> "" Then
+        If IsNumeric(L1SprPTxt.Text) Then
             L1SprPTxt.Text = FormatNumber(L1SprPTxt.Text, 2, , , True)
         End If
     End Sub
     Private Sub L2SprPTxt_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles L2SprPTxt.Leave
-        If L2SprPTxt.Text <> "" Then
+        If IsNumeric(L2SprPTxt.Text) Then
             L2SprPTxt.Text = FormatNumber(L2SprPTxt.Text, 2, , , True)
         End If
     End Sub
     Private Sub L3SprPTxt_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles L3SprPTxt.Leave
-        If L3SprPTxt.Text <> "" Then
+        If IsNumeric(L3SprPTxt.Text) Then
             L3SprPTxt.Text = FormatNumber(L3SprPTxt.Text, 2, , , True)
         End If
     End Sub
     Private Sub L4SprPTxt_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles L4SprPTxt.Leave
-        If L4SprPTxt.Text <> "" Then
+        If IsNumeric(L4SprPTxt.Text) Then
             L4SprPTxt.Text = FormatNumber(L4SprPTxt.Text, 2, , , True)
         End If
     End Sub
     Private Sub L5SprPTxt_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles L5SprPTxt.Leave
-        If L5SprPTxt.Text <> "" Then
+        If IsNumeric(L5SprPTxt.Text) Then
             L5SprPTxt.Text = FormatNumber(L5SprPTxt.Text, 2, , , True)
         End If
     End Sub
     Private Sub L1FallPTxt_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles L1FallPTxt.Leave
-        If L1FallPTxt.Text <> "" Then
+        If IsNumeric(L1FallPTxt.Text) Then
             L1FallPTxt.Text = FormatNumber(L1FallPTxt.Text, 2, , , True)
         End If
     End Sub
     Private Sub L2FallPTxt_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles L2FallPTxt.Leave
-        If L2FallPTxt.Text <> "" Then
+        If IsNumeric(L2FallPTxt.Text) Then
             L2FallPTxt.Text = FormatNumber(L2FallPTxt.Text, 2, , , True)
         End If
     End Sub
     Private Sub L3FallPTxt_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles L3FallPTxt.Leave
-        If L3FallPTxt.Text <> "" Then
+        If IsNumeric(L3FallPTxt.Text) Then
             L3FallPTxt.Text = FormatNumber(L3FallPTxt.Text, 2, , , True)
         End If
     End Sub
     Private Sub L4FallPTxt_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles L4FallPTxt.Leave
-        If L4FallPTxt.Text <> "" Then
+        If IsNumeric(L4FallPTxt.Text) Then
             L4FallPTxt.Text = FormatNumber(L4FallPTxt.Text, 2, , , True)
         End If
     End Sub
     Private Sub L5FallPTxt_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles L5FallPTxt.Leave
-        If L5FallPTxt.Text <> "" Then
+        If IsNumeric(L5FallPTxt.Text) Then
             L5FallPTxt.Text = FormatNumber(L5FallPTxt.Text, 2, , , True)
         End If
     End Sub
     Private Sub L1WinPTxt_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles L1WinPTxt.Leave
-        If L1WinPTxt.Text <> "" Then
+        If IsNumeric(L1WinPTxt.Text) Then
             L1WinPTxt.Text = FormatNumber(L1WinPTxt.Text, 2, , , True)
         End If
     End Sub
     Private Sub L2WinPTxt_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles L2WinPTxt.Leave
-        If L2WinPTxt.Text <> "" Then
+        If IsNumeric(L2WinPTxt.Text) Then
             L2WinPTxt.Text = FormatNumber(L2WinPTxt.Text, 2, , , True)
         End If
     End Sub
     Private Sub L3WinPTxt_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles L3WinPTxt.Leave
-        If L3WinPTxt.Text <> "" Then
+        If IsNumeric(L3WinPTxt.Text) Then
             L3WinPTxt.Text = FormatNumber(L3WinPTxt.Text, 2, , , True)
         End If
     End Sub
     Private Sub L4WinPTxt_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles L4WinPTxt.Leave
-        If L4WinPTxt.Text <> "" Then
+        If IsNumeric(L4WinPTxt.Text) Then
             L4WinPTxt.Text = FormatNumber(L4WinPTxt.Text, 2, , , True)
         End If
     End Sub
     Private Sub L5WinPTxt_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles L5WinPTxt.Leave
-        If L5WinPTxt.Text <> "" Then
+        If IsNumeric(L5WinPTxt.Text) Then
             L5WinPTxt.Text = FormatNumber(L5WinPTxt.Text, 2, , , True)
         End If
     End Sub
     Private Sub L1SumPTxt_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles L1SumPTxt.Leave
-        If L1SumPTxt.Text <> "" Then
+        If IsNumeric(L1SumPTxt.Text) Then
             L1SumPTxt.Text = FormatNumber(L1SumPTxt.Text, 2, , , True)
         End If
     End Sub
     Private Sub L2SumPTxt_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles L2SumPTxt.Leave
-        If L2SumPTxt.Text <> "" Then
+        If IsNumeric(L2SumPTxt.Text) Then
             L2SumPTxt.Text = FormatNumber(L2SumPTxt.Text, 2, , , True)
         End If
     End Sub
     Private Sub L3SumPTxt_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles L3SumPTxt.Leave
-        If L3SumPTxt.Text <> "" Then
+        If IsNumeric(L3SumPTxt.Text) Then
             L3SumPTxt.Text = FormatNumber(L3SumPTxt.Text, 2, , , True)
         End If
     End Sub
     Private Sub L4SumPTxt_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles L4SumPTxt.Leave
-        If L4SumPTxt.Text <> "" Then
+        If IsNumeric(L4SumPTxt.Text) Then
             L4SumPTxt.Text = FormatNumber(L4SumPTxt.Text, 2, , , True)
         End If
     End Sub
     Private Sub L5SumPTxt_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles L5SumPTxt.Leave
-        If L5SumPTxt.Text <> "" Then
+        If IsNumeric(L5SumPTxt.Text) Then
             L5SumPTxt.Text = FormatNumber(L5SumPTxt.Text, 2, , , True)
         End If
     End Sub
