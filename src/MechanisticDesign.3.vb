@@ -19,7 +19,7 @@ Partial Public Class MechanisticDesign
         SprModul_unit.Text = "(Ksi)"
         SumModul_unit.Text = "(Ksi)"
         FallModul_unit.Text = "(Ksi)"
-        WinModul_unit.Text = "{Ksi)"
+        WinModul_unit.Text = "(Ksi)"
         Density_unit.Text = "(pcf)"
         If TirePressureTxt.Text <> vbNullString Then
             ' Math.Round with no mode rounds halves to even, so 2.5 becomes 2 and 3.5 becomes 4.
@@ -248,10 +248,11 @@ Partial Public Class MechanisticDesign
             System.IO.Directory.CreateDirectory(strExeFilePath)
         End If
         Dim strWorkPath As String = strExeFilePath & "\Data\TireLoadLookup.xml"
-        ' With OpenOrCreate, a missing file is created empty here instead of raising. Failures
-        ' while reading into the grid are caught below.
-        Dim s As System.IO.Stream = System.IO.File.Open(strWorkPath, IO.FileMode.OpenOrCreate)
+        ' With OpenOrCreate, a missing file is created empty instead of raising. Failures while
+        ' opening the file or reading into the grid are caught below.
+        Dim s As System.IO.Stream = Nothing
         Try
+            s = System.IO.File.Open(strWorkPath, IO.FileMode.OpenOrCreate)
             If s IsNot Nothing Then
                 selectTiresForm.FpSpread1.Open(s)
             End If
@@ -279,8 +280,9 @@ Partial Public Class MechanisticDesign
             System.IO.Directory.CreateDirectory(strExeFilePath)
         End If
         Dim strWorkPath As String = strExeFilePath & "\Data\SelectLocations.xml"
-        Dim s As System.IO.Stream = System.IO.File.Open(strWorkPath, IO.FileMode.OpenOrCreate)
+        Dim s As System.IO.Stream = Nothing
         Try
+            s = System.IO.File.Open(strWorkPath, IO.FileMode.OpenOrCreate)
             If s IsNot Nothing Then
                 selectlocations.FpSpread1.Open(s)
             End If
@@ -340,8 +342,9 @@ Partial Public Class MechanisticDesign
             System.IO.Directory.CreateDirectory(strExeFilePath)
         End If
         Dim strWorkPath As String = strExeFilePath & "\Data\" & "SelectLayers.xml"
-        Dim s As System.IO.Stream = System.IO.File.Open(strWorkPath, IO.FileMode.OpenOrCreate)
+        Dim s As System.IO.Stream = Nothing
         Try
+            s = System.IO.File.Open(strWorkPath, IO.FileMode.OpenOrCreate)
             If s IsNot Nothing Then
                 selectLayersForm.FpSpread1.Open(s)
             End If
