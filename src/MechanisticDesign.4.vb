@@ -184,7 +184,7 @@ Partial Public Class MechanisticDesign
             ' the top with a four-season PastDamage sum of 80 or more is reported.
             If StructuralSection(AUsedSeason, k).BoundLayer And PastDamage >= 80 Then
                 FailedLayer = StructuralSection(AUsedSeason, k).Description
-                FailingPercent = Format(StructuralSection(0, k).PastDamage, "##.##")
+                FailingPercent = Format(PastDamage, "##.##")
                 Return True
             End If
         Next k
