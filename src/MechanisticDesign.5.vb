@@ -60,6 +60,7 @@ Partial Public Class MechanisticDesign
         Dim completePath As String = path + "\Data\" + "\TempOUT"
         ' This throws FileNotFoundException if the results file is missing.
         Dim read As New System.IO.StreamReader(completePath)
+        Try
 
         ' The title line is discarded once for the whole file, not once per season.
         read.ReadLine()             'read first line with titles
@@ -200,7 +201,9 @@ Partial Public Class MechanisticDesign
         ' Both arrays are stored even when the display test below fails.
         StructuralSection = tmpStructuralSection
         StressStrain = tmpRecords
+        Finally
         read.Close()
+        End Try
 
         'Convert to Metrics for display if selected
         If (Not chkOverlay.Checked Or chkOverlay.Checked And Not ComputingOverlay And AsphaltLayerFailed(inputFile, inputFile) Or chkOverlay.Checked And Not ComputingOverlay And AllLayersAreAdequate() Or chkOverlay.Checked And ComputingOverlay And AllLayersAreAdequate()) Then
@@ -424,9 +427,9 @@ Partial Public Class MechanisticDesign
             End If
 
             If TAI4CkBx.Checked Then
-                TotalResultsSheet.FpSpread1.Sheets("Mechanistic").Cells(28, 4).Value = A3AirTxt.Text
-                TotalResultsSheet.FpSpread1.Sheets("Mechanistic").Cells(29, 4).Value = A3AspTxt.Text
-                TotalResultsSheet.FpSpread1.Sheets("Mechanistic").Cells(30, 4).Value = A3DenTxt.Text
+                TotalResultsSheet.FpSpread1.Sheets("Mechanistic").Cells(28, 4).Value = A4AirTxt.Text
+                TotalResultsSheet.FpSpread1.Sheets("Mechanistic").Cells(29, 4).Value = A4AspTxt.Text
+                TotalResultsSheet.FpSpread1.Sheets("Mechanistic").Cells(30, 4).Value = A4DenTxt.Text
                 TotalResultsSheet.FpSpread1.Sheets("Mechanistic").Cells(31, 1).Value = "Yes"
                 If UnitType1.Checked Then
                     TotalResultsSheet.FpSpread1.Sheets("Mechanistic").Cells(30, 3).Value = "Density (kg/m3)"
