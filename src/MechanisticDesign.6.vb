@@ -41,7 +41,7 @@ Partial Public Class MechanisticDesign
             End If
         Next
         Main.SaveDataAllModules()
-        NewFrm.DataChanged = False
+        If NewFrm IsNot Nothing Then NewFrm.DataChanged = False
         Me.Close()
     End Sub
     Private Sub CreateVariableArrays()
@@ -258,8 +258,8 @@ Partial Public Class MechanisticDesign
         Loop
         Dim strTheFileName As String
         Dim AppPath As String = Application.StartupPath
-        If Not Directory.Exists(AppPath) Then
-            Directory.CreateDirectory(AppPath)
+        If Not Directory.Exists(AppPath & "\My FPD Projects") Then
+            Directory.CreateDirectory(AppPath & "\My FPD Projects")
         End If
         ' An overlay run always gives _Overlay. Otherwise index 0 gives _New, index 1 gives
         ' _Existing, and any other index gives _Overlay.
@@ -424,6 +424,7 @@ Partial Public Class MechanisticDesign
                 NewFrm = Main.MdiChildren(ind)
             End If
         Next
+        If NewFrm Is Nothing Then Exit Sub
         NewFrm.MdiParent = Main
 
         If chkOverlay.Checked = True Then

@@ -121,6 +121,7 @@ Partial Public Class MechanisticDesign
                 TotalResults = Main.MdiChildren(frm)
             End If
         Next
+        If TotalResults Is Nothing Then Exit Sub
 
         With TotalResults
             .MdiParent = Main
