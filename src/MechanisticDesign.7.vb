@@ -32,7 +32,7 @@ Partial Public Class MechanisticDesign
             ' StoreLayerResults or SeasonP and throws IndexOutOfRangeException.
             Season = CalcResponses(I).Season
             Layer = CalcResponses(I).layer
-            With ProcessedResults(Layer)
+            With ProcessedResults(I)
                 .x = CalcResponses(I).xcord
                 .Y = CalcResponses(I).ycord
                 .Z = CalcResponses(I).zcord
@@ -54,9 +54,9 @@ Partial Public Class MechanisticDesign
                     If .ZStress > StoreLayerResults(Season, Layer).MaxStress Then 'condition for max stress at layer
                         With StoreLayerResults(Season, Layer)
                             ' Same rebinding as the strain case: the point's stress is reached
-                            ' through ProcessedResults(Layer), because the dot now refers to
+                            ' through ProcessedResults(I), because the dot now refers to
                             ' StoreLayerResults.
-                            .MaxStress = ProcessedResults(Layer).ZStress 'max stress
+                            .MaxStress = ProcessedResults(I).ZStress 'max stress
                             ' Cycles to failure are recomputed only when the maximum rises, so
                             ' they always match the current MaxStress.
                             .CyclesToFailure = PerUllidtz(.Modulus, .MaxStress, UllitzRegionalConstant) 'cycles to failure
@@ -71,15 +71,15 @@ Partial Public Class MechanisticDesign
                         With StoreLayerResults(Season, Layer)
                             ' Inside this inner With the leading dot refers to StoreLayerResults,
                             ' so the point's strain must be reached through
-                            ' ProcessedResults(Layer) explicitly. A bare .XStrain here would read
+                            ' ProcessedResults(I) explicitly. A bare .XStrain here would read
                             ' the layer's own field.
-                            .MaxStrain = ProcessedResults(Layer).XStrain 'max strain
+                            .MaxStrain = ProcessedResults(I).XStrain 'max strain
                             .CyclesToFailure = TAIequation(.ACdensity, .ACair, .ACasphalt, .MaxStrain, .Modulus) 'cycles to failure
                         End With
                     End If
                     If .YStrain > StoreLayerResults(Season, Layer).MaxStrain Then 'condition for max strain at layer
                         With StoreLayerResults(Season, Layer)
-                            .MaxStrain = ProcessedResults(Layer).YStrain 'max strain
+                            .MaxStrain = ProcessedResults(I).YStrain 'max strain
                             .CyclesToFailure = TAIequation(.ACdensity, .ACair, .ACasphalt, .MaxStrain, .Modulus) 'cycles to failure
                         End With
                     End If
@@ -474,7 +474,10 @@ Partial Public Class MechanisticDesign
                     End If
                 End If
                 If TAI3CkBx.Checked Then
-                    If .FpSpread1.Sheets("Mechanistic").Cells(27, 11).Value > 80 Then
+                    If .FpSpread1.Sheets("Mechanistic").Cells(27, 11).Value > 100 Then
+                        .FpSpread1.Sheets("Mechanistic").Cells(27, 11).BackColor = Color.LightSalmon
+                        ACDamageOver100 = True
+                    ElseIf .FpSpread1.Sheets("Mechanistic").Cells(27, 11).Value > 80 Then
                         .FpSpread1.Sheets("Mechanistic").Cells(27, 11).BackColor = Color.Yellow
                     Else
                         .FpSpread1.Sheets("Mechanistic").Cells(27, 11).BackColor = SystemColors.ControlLight
@@ -549,7 +552,10 @@ Partial Public Class MechanisticDesign
                     End If
                 End If
                 If TAI4CkBx.Checked Then
-                    If .FpSpread1.Sheets("Mechanistic").Cells(32, 11).Value > 80 Then
+                    If .FpSpread1.Sheets("Mechanistic").Cells(32, 11).Value > 100 Then
+                        .FpSpread1.Sheets("Mechanistic").Cells(32, 11).BackColor = Color.LightSalmon
+                        ACDamageOver100 = True
+                    ElseIf .FpSpread1.Sheets("Mechanistic").Cells(32, 11).Value > 80 Then
                         .FpSpread1.Sheets("Mechanistic").Cells(32, 11).BackColor = Color.Yellow
                     Else
                         .FpSpread1.Sheets("Mechanistic").Cells(32, 11).BackColor = SystemColors.ControlLight
