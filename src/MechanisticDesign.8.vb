@@ -20,6 +20,7 @@ Partial Public Class MechanisticDesign
 
         Dim MyFileSpot As String = PathSName + "\Data\" + "\TempIN"
         Dim objWriter As New System.IO.StreamWriter(MyFileSpot)
+        Try
         Dim LoadsOutput As Integer
         LoadsOutput = 0 'This number is the number of loads which will be on the output from ELSYM
         If LX_1.Text <> Nothing And LY_1.Text <> Nothing Then LoadsOutput = 1
@@ -1029,10 +1030,12 @@ Partial Public Class MechanisticDesign
         MLforSeason = SummerML + FallML + WinterML + RunNumber
         ' END follows the last PROBLEM block and is written even if no season was checked.
         objWriter.WriteLine("END")
-        objWriter.Close()
         ' Hands the resized array back. A season row is filled only when its season was checked,
         ' so unchecked rows keep their earlier contents.
         StructuralSection = layers
+        Finally
+            objWriter.Close()
+        End Try
         ' The function always returns Nothing. Its results are TempIN and StructuralSection, along
         ' with TireLocal, EvalPoints, TireLoad, TirePressure, NumberLayers and AUsedSeason.
         Return Nothing
