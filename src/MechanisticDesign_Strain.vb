@@ -28,6 +28,7 @@ Partial Public Class MechanisticDesign
         ' writes UTF-8 without a byte order mark. The file stays open until Close at the end of
         ' the method.
         Dim TempINWrite As New System.IO.StreamWriter(TempIN)
+        Try
         Dim a, b As Double
         Dim k As Integer
         Dim N1, N2, N3, N4 As String
@@ -1031,6 +1032,9 @@ Partial Public Class MechanisticDesign
         ' The function has no return type and always returns Nothing. Callers get the results
         ' through the file and the class fields set here.
         Return Nothing
+        Finally
+            TempINWrite.Dispose()
+        End Try
     End Function
 
 
