@@ -31,17 +31,17 @@ Public Class Opening
         Dim appDirectory As String
         Dim sfile As Stream = Nothing
 
-        ' Only the startup folder is ensured. The Data subfolder must already exist, because
-        ' File.Open below runs outside the Try.
+        ' Only the startup folder is ensured. The Data subfolder must already exist, or the
+        ' lookup cannot be opened and the message below is shown.
         appDirectory = Application.StartupPath
         If Not Directory.Exists(appDirectory) Then Directory.CreateDirectory(appDirectory)
 
         Dim filename As String = appDirectory & "\Data\TireLoadLookup.xml"
-        ' OpenOrCreate leaves an empty file behind when the lookup is missing. Loading it then
-        ' fails and the message below is shown.
-        Dim fstream As Stream = File.Open(filename, FileMode.OpenOrCreate)
+        ' A missing lookup is not created. Opening it then fails and the message below is shown.
+        Dim fstream As Stream = Nothing
 
         Try
+            fstream = File.Open(filename, FileMode.Open)
             If Not fstream Is Nothing Then
                 ' The SelectTires form is never shown. It is only used to read the lookup sheet
                 ' and is closed after the values are copied.
@@ -104,10 +104,11 @@ Public Class Opening
         If Not Directory.Exists(appDirectory) Then Directory.CreateDirectory(appDirectory)
 
         Dim filename As String = appDirectory & "\Data\SelectActivity.xml"
-        ' As in Load, the Data folder must exist because File.Open is outside the Try.
-        Dim fstream As Stream = File.Open(filename, FileMode.OpenOrCreate)
+        ' As in Load, a missing file is not created and the message below is shown.
+        Dim fstream As Stream = Nothing
 
         Try
+            fstream = File.Open(filename, FileMode.Open)
             If Not fstream Is Nothing Then
                 frmSelectActivity.FpSpread1.Open(fstream)
             End If
@@ -187,6 +188,7 @@ Public Class Opening
                 Catch ex As Exception
                     MessageBox.Show("Cannot save file to the location. Original error: " & ex.Message)
                     Me.Cursor = Cursors.Default
+                    Exit Sub
                 Finally
                     ' Check this again, since we need to make sure we didn't throw an exception on open.
                     If Not (sfile Is Nothing) Then
@@ -211,8 +213,8 @@ Public Class Opening
 
                 'we need to first save the ESAL form, as it affects LCCA form data
                 For ix = 0 To Main.MdiChildren.Count - 1
-                    ' An exception in one child is swallowed so the loop goes on to the remaining
-                    ' forms.
+                    ' An exception while saving stops the copy, so no form is closed with unsaved
+                    ' changes.
                     Try
                         If Mid(Main.MdiChildren(ix).Text, 1, 4) = "ESAL" Then
                             Dim frmMdiChild As ESALCalculation = Main.MdiChildren(ix)
@@ -229,7 +231,10 @@ Public Class Opening
                                 frmMdiChild.ESALDataChangedfromMain = False
                             End If
                         End If
-                    Catch
+                    Catch ex As Exception
+                        MessageBox.Show("Cannot save ESAL data. Original error: " & ex.Message)
+                        Me.Cursor = Cursors.Default
+                        Exit Sub
                     End Try
                 Next
 
@@ -308,6 +313,7 @@ Public Class Opening
                                 Catch ex As Exception
                                     MessageBox.Show("Cannot save file to disk. Original error: " & ex.Message)
                                     Me.Cursor = Cursors.Default
+                                    Exit Sub
                                 Finally
                                     ' Check this again, since we need to make sure we didn't throw an exception on open.
                                     If Not (sfile Is Nothing) Then
@@ -324,6 +330,7 @@ Public Class Opening
                                 Catch ex As Exception
                                     MessageBox.Show("Cannot save file to disk. Original error: " & ex.Message)
                                     Me.Cursor = Cursors.Default
+                                    Exit Sub
                                 Finally
                                     ' Check this again, since we need to make sure we didn't throw an exception on open.
                                     If Not (sfile Is Nothing) Then
@@ -332,7 +339,10 @@ Public Class Opening
                                 End Try
                             End If
                         End If
-                    Catch
+                    Catch ex As Exception
+                        MessageBox.Show("Cannot save file to disk. Original error: " & ex.Message)
+                        Me.Cursor = Cursors.Default
+                        Exit Sub
                     End Try
                 Next
             End If
@@ -340,8 +350,7 @@ Public Class Opening
             'Close all static forms
             If nFileCount = 4 Then
                 ' Children are closed from the highest index down, so the lower indices stay valid
-                ' while the collection shrinks. Only counts of 1 to 4 close anything. With a count
-                ' above 4, every form stays open.
+                ' while the collection shrinks.
                 Main.MdiChildren(3).Close()
                 Main.MdiChildren(2).Close()
                 Main.MdiChildren(1).Close()
@@ -355,6 +364,10 @@ Public Class Opening
                 Main.MdiChildren(0).Close()
             ElseIf nFileCount = 1 Then
                 Main.MdiChildren(0).Close()
+            ElseIf nFileCount > 4 Then
+                For k As Integer = nFileCount - 1 To 0 Step -1
+                    Main.MdiChildren(k).Close()
+                Next
             ElseIf nFileCount = 0 Then
                 'do nothing there is no form open, just proceed
             End If
@@ -425,6 +438,9 @@ Public Class Opening
                 End If
             Catch ex As Exception
                 MessageBox.Show("Cannot read file from disk. Original error: " & ex.Message)
+                frm_TotalResults.Close()
+                Me.Cursor = Cursors.Default
+                Exit Sub
             Finally
                 ' Check this again, since we need to make sure we didn't throw an exception on open.
                 If Not (sfileoriginal Is Nothing) Then
