@@ -81,8 +81,8 @@ Public Class SelectActivity
                 'find if there is an active window
                 For i = 0 To Main.MdiChildren.Count - 1
 
-                    ' Every window whose title starts with "LCCA" gets the rows, but x ends as the
-                    ' last match, so only that window is recalculated below.
+                    ' Every window whose title starts with "LCCA" gets the rows, and each one with a
+                    ' selected scenario is recalculated after they are added.
                     If Mid(Main.MdiChildren(i).Text, 1, 4) = "LCCA" Then
                         nactive = i
 
@@ -117,6 +117,7 @@ Public Class SelectActivity
 
                         x.DataGridView1.Rows.Add()
                         x.DataGridView1.Rows(tiRow - 1).Cells(0).Value = "Salvage"
+                        If x.CBScenario.SelectedItem IsNot Nothing Then x.Calculate_Scenario_PV(x.CBScenario.SelectedItem)
 
                     Else
                     End If
