@@ -190,16 +190,18 @@ Public Class SelectLayers
         ' never be removed.
         If CInt(lblSelectedRow.Text) > 0 Then
             Dim Sheet1Row As FarPoint.Win.Spread.Row = FpSpread1.ActiveSheet.Rows(lblSelectedRow.Text)
-            ' Removing a row does not set bolDataChange, so closing without clicking Save drops
-            ' the deletion silently.
+            ' Removing a row sets bolDataChange, so closing without clicking Save asks to save
+            ' the deletion.
             Sheet1Row.Remove()
+            bolDataChange = True
+            lblSelectedRow.Text = 0
         End If
 
     End Sub
 
     Private Sub SelectLayers_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
 
-        ' Only key presses in the grid set this flag.
+        ' Key presses in the grid and row deletions set this flag.
         If bolDataChange Then
 
             Dim FileMessage As Object
