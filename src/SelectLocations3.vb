@@ -66,6 +66,8 @@ Public Class SelectLocations3
         Dim Row As FarPoint.Win.Spread.Row = FpSpread1.ActiveSheet.Rows(CInt(lblSelectedRow.Text))
         ' This only changes the sheet. The file on disk is rewritten only when the data is saved.
         Row.Remove()
+        bolDataChange = True
+        lblSelectedRow.Text = 0
 
     End Sub
 
