@@ -159,6 +159,7 @@ Public Class SelectTires
             element1 = FpSpread1.ActiveSheet.Rows(CInt(lblSelectedRow.Text))
             element1.Remove()
             bolDataChange = True
+            lblSelectedRow.Text = 0
         Else
             MessageBox.Show("ESAL Load cannot be deleted.")
         End If
