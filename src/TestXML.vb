@@ -6,8 +6,9 @@ Public Class TestXML
         Dim AppStartUpPath As String = Application.StartupPath
         Dim xmlPathFile As String = AppStartUpPath & "\Data\TestLoadTire_DeleteFullRecords.xml"
 
-        ' ReadXml adds to LoadTires' existing tables instead of clearing them, so clicking again
-        ' can load the rows twice.
+        ' ReadXml adds to LoadTires' existing tables instead of clearing them, so the
+        ' rows are cleared first.
+        LoadTires.Clear()
         LoadTires.ReadXml(xmlPathFile)
         DataGridView1.DataSource = (LoadTires)
         ' Must match the table name read from the file's Tire elements.
