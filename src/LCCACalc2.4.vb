@@ -164,11 +164,11 @@ Partial Public Class LCCACalc2
         ' is the lowest present value.
         Array.Sort(lccaRankPV)
 
-        ' Setting j to PCNumber ends the inner loop at the first scenario whose total equals the
-        ' i-th smallest value.
+        ' Setting j to PCNumber ends the inner loop at the first scenario not yet ranked whose
+        ' total equals the i-th smallest value, so equal totals get consecutive ranks.
         For i As Integer = 1 To PCNumber
             For j As Integer = 1 To PCNumber
-                If lccaSummary(j).TotalNetValue = lccaRankPV(i) Then
+                If lccaSummary(j).TotalNetValue = lccaRankPV(i) AndAlso lccaSummary(j).Rank = 0 Then
                     lccaSummary(j).Rank = i
                     j = PCNumber
                 End If
