@@ -216,10 +216,10 @@ Partial Public Class LCCACalc2
         strPath = Application.StartupPath()
         If Not System.IO.Directory.Exists(strPath) Then System.IO.Directory.CreateDirectory(strPath)
         strXMLToOpen = strPath & "\Data\" & "SelectActivity.xml"
-        ' OpenOrCreate leaves an empty SelectActivity.xml behind when the file does not exist yet.
-        xmlIn = System.IO.File.Open(strXMLToOpen, IO.FileMode.OpenOrCreate)
 
         Try
+            ' OpenOrCreate leaves an empty SelectActivity.xml behind when the file does not exist yet.
+            xmlIn = System.IO.File.Open(strXMLToOpen, IO.FileMode.OpenOrCreate)
             If Not (xmlIn Is Nothing) Then gSelectChildForm.FpSpread1.Open(xmlIn)
         Catch ex As Exception
 
