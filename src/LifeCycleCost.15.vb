@@ -652,8 +652,8 @@ Partial Public Class LifeCycleCost
         Dim path As String
         path = TotalResults.FpSpread1.Sheets("Project Info").Cells(10, 1).Text
         Dim fs As Stream = Nothing
-        fs = File.Create(path, 2)
         Try
+            fs = File.Create(path, 2)
             If Not (fs Is Nothing) Then
                 TotalResults.FpSpread1.Save(fs, False)
                 TotalResults.DataChanged = False
