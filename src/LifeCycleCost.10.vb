@@ -853,7 +853,7 @@ Partial Class LifeCycleCost
             Next
 
             'Add salvage cost row
-            FpSpread1.Sheets("Alternative 1").Cells(3 + analysis_period, 0).Text = 35
+            FpSpread1.Sheets("Alternative 1").Cells(3 + analysis_period, 0).Text = analysis_period
             ' The salvage row sits directly below the last year row.
             FpSpread1.Sheets("Alternative 1").Cells(3 + analysis_period, 1).Text = "Salvage" + ControlChars.CrLf + "Cost"
             ' Salvage is entered as a negative amount, so adding it lowers the totals. Math.Round
@@ -907,7 +907,7 @@ Partial Class LifeCycleCost
             Next
 
             'Add salvage cost row
-            FpSpread1.Sheets("Alternative 2").Cells(3 + analysis_period, 0).Text = 35
+            FpSpread1.Sheets("Alternative 2").Cells(3 + analysis_period, 0).Text = analysis_period
             FpSpread1.Sheets("Alternative 2").Cells(3 + analysis_period, 1).Text = "Salvage" + ControlChars.CrLf + "Cost"
             FpSpread1.Sheets("Alternative 2").Cells(3 + analysis_period, 8).Text = Math.Round(tot_salvage_perc * -1.0)
             FpSpread1.Sheets("Alternative 2").Cells(3 + analysis_period, 10).Text = Math.Round(tot_salvage_perc * -1.0)
@@ -947,7 +947,7 @@ Partial Class LifeCycleCost
             Next
 
             'Add salvage cost row
-            FpSpread1.Sheets("Alternative 3").Cells(3 + analysis_period, 0).Text = 35
+            FpSpread1.Sheets("Alternative 3").Cells(3 + analysis_period, 0).Text = analysis_period
             FpSpread1.Sheets("Alternative 3").Cells(3 + analysis_period, 1).Text = "Salvage" + ControlChars.CrLf + "Cost"
             FpSpread1.Sheets("Alternative 3").Cells(3 + analysis_period, 8).Text = Math.Round(tot_salvage_perc * -1.0)
             FpSpread1.Sheets("Alternative 3").Cells(3 + analysis_period, 10).Text = Math.Round(tot_salvage_perc * -1.0)
@@ -989,7 +989,7 @@ Partial Class LifeCycleCost
             Next
 
             'Add salvage cost row
-            FpSpread1.Sheets("Alternative 4").Cells(3 + analysis_period, 0).Text = 35
+            FpSpread1.Sheets("Alternative 4").Cells(3 + analysis_period, 0).Text = analysis_period
             FpSpread1.Sheets("Alternative 4").Cells(3 + analysis_period, 1).Text = "Salvage" + ControlChars.CrLf + "Cost"
             FpSpread1.Sheets("Alternative 4").Cells(3 + analysis_period, 8).Text = Math.Round(tot_salvage_perc * -1.0)
             FpSpread1.Sheets("Alternative 4").Cells(3 + analysis_period, 10).Text = Math.Round(tot_salvage_perc * -1.0)
@@ -1031,7 +1031,7 @@ Partial Class LifeCycleCost
             Next
 
             'Add salvage cost row
-            FpSpread1.Sheets("Alternative 5").Cells(3 + analysis_period, 0).Text = 35
+            FpSpread1.Sheets("Alternative 5").Cells(3 + analysis_period, 0).Text = analysis_period
             FpSpread1.Sheets("Alternative 5").Cells(3 + analysis_period, 1).Text = "Salvage" + ControlChars.CrLf + "Cost"
             FpSpread1.Sheets("Alternative 5").Cells(3 + analysis_period, 8).Text = Math.Round(tot_salvage_perc * -1.0)
             FpSpread1.Sheets("Alternative 5").Cells(3 + analysis_period, 10).Text = Math.Round(tot_salvage_perc * -1.0)
