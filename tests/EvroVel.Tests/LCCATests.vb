@@ -157,6 +157,25 @@ Public Class LCCATests
     End Sub
 
     <Fact>
+    Public Sub EqualTotalsGetRanksInTurnAndALifeEndingBeforeThePeriodLeavesNoSalvage()
+        Dim lcca = OpenFilled()
+        Dim sheet = Run(Function() Child(Of EvroVel.TotalResults)("Workbook").FpSpread1.Sheets("LCCA"))
+        Run(Sub()
+                ' Reconstruction in 2025 with a 20-year life ends five years before 2050.
+                TypeScenario(lcca, {"Reconstruction", "20", "1200000", "15", "2000"})
+                Assert.Equal({"Salvage", "0", "0"}, {lcca.DataGridView1.Rows(1).Cells(0).Value, CStr(lcca.DataGridView1.Rows(1).Cells(2).Value), CStr(CDbl(lcca.DataGridView1.Rows(1).Cells(3).Value))})
+                TypeScenario(lcca, {"Mill and Fill", "30", "400000", "5", "500"})
+                TypeScenario(lcca, {"Mill and Fill", "30", "400000", "5", "500"})
+            End Sub)
+        For Each command As String In {"Run LCCA", "Save"}
+            Run(Sub()
+                    If command = "Save" Then lcca.cmdSave.PerformClick() Else lcca.cmdRunLCCA.PerformClick()
+                    Assert.Equal({"2", "1", "3", "2", "1", "3"}, {sheet.Cells(6, 0).Text, sheet.Cells(6, 2).Text, sheet.Cells(7, 0).Text, sheet.Cells(7, 2).Text, sheet.Cells(8, 0).Text, sheet.Cells(8, 2).Text})
+                End Sub)
+        Next
+    End Sub
+
+    <Fact>
     Public Sub EmptyOrNonNumericEntriesGetTheCodesMessages()
         Dim lcca = OpenFilled()
         Run(Sub()
