@@ -495,9 +495,9 @@ Partial Public Class MechanisticDesign
                         .FpSpread1.Sheets("Mechanistic").Cells(29, 1).Value = L4ThickTxt.Text
                     End If
                     If TAI4CkBx.Checked Then
-                        .FpSpread1.Sheets("Mechanistic").Cells(28, 4).Value = A3AirTxt.Text
-                        .FpSpread1.Sheets("Mechanistic").Cells(29, 4).Value = A3AspTxt.Text
-                        .FpSpread1.Sheets("Mechanistic").Cells(30, 4).Value = A3DenTxt.Text
+                        .FpSpread1.Sheets("Mechanistic").Cells(28, 4).Value = A4AirTxt.Text
+                        .FpSpread1.Sheets("Mechanistic").Cells(29, 4).Value = A4AspTxt.Text
+                        .FpSpread1.Sheets("Mechanistic").Cells(30, 4).Value = A4DenTxt.Text
                         .FpSpread1.Sheets("Mechanistic").Cells(31, 1).Value = "Yes"
                         If UnitType1.Checked Then .FpSpread1.Sheets("Mechanistic").Cells(30, 3).Value = "Density (kg/m3)" Else .FpSpread1.Sheets("Mechanistic").Cells(30, 3).Value = "Density (pcf)"
                         .FpSpread1.Sheets("Mechanistic").Cells(28, 8).Value = Math.Round(StructuralSection(1, 4).MaxStrain * 1000000, 2)
@@ -816,9 +816,9 @@ Partial Public Class MechanisticDesign
                         .FpSpread1.Sheets("Mechanistic").Cells(29, 1).Value = L4ThickTxt.Text
                     End If
                     If TAI4CkBx.Checked Then
-                        .FpSpread1.Sheets("Mechanistic").Cells(28, 4).Value = A3AirTxt.Text
-                        .FpSpread1.Sheets("Mechanistic").Cells(29, 4).Value = A3AspTxt.Text
-                        .FpSpread1.Sheets("Mechanistic").Cells(30, 4).Value = A3DenTxt.Text
+                        .FpSpread1.Sheets("Mechanistic").Cells(28, 4).Value = A4AirTxt.Text
+                        .FpSpread1.Sheets("Mechanistic").Cells(29, 4).Value = A4AspTxt.Text
+                        .FpSpread1.Sheets("Mechanistic").Cells(30, 4).Value = A4DenTxt.Text
                         .FpSpread1.Sheets("Mechanistic").Cells(31, 1).Value = "Yes"
                         If UnitType1.Checked Then .FpSpread1.Sheets("Mechanistic").Cells(30, 3).Value = "Density (kg/m3)" Else .FpSpread1.Sheets("Mechanistic").Cells(30, 3).Value = "Density (pcf)"
                         .FpSpread1.Sheets("Mechanistic").Cells(28, 8).Value = Math.Round(StructuralSection(1, 3).MaxStrain * 1000000, 2)
