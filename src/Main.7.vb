@@ -35,6 +35,10 @@ Partial Public Class Main
                     gTotalResults = Me.MdiChildren(i)
                 End If
             Next
+            If gTotalResults Is Nothing Then
+                Cursor = Cursors.Default
+                Exit Sub
+            End If
 
             Dim frmExcessFines As New ExcessFineDesign
             frmExcessFines.MdiParent = Me
