@@ -178,10 +178,10 @@ Partial Public Class ESALCalculation
 
         Try
             ' Lane 1 is required and blank lanes 2 to 6 count as 0, so the lane shares must add up
-            ' to exactly 100, with no tolerance, e.g. 55 + 45 for a two-lane road. Fractional
-            ' shares are compared as a Double sum.
+            ' to 100, e.g. 55 + 45 for a two-lane road. Fractional shares are compared as a Double
+            ' sum with a tiny tolerance for rounding.
             BaseTotalPCTxAADT = PCTBaseLane1 + PCTBaseLane2 + PCTBaseLane3 + PCTBaseLane4 + PCTBaseLane5 + PCTBaseLane6
-            If BaseTotalPCTxAADT <> 100 Then
+            If Math.Abs(BaseTotalPCTxAADT - 100) > 0.000000001 Then
                 MessageBox.Show("The sum of percentage base year AADT of all lanes must be 100.")
                 CheckDataEntryCorrect = False
                 Exit Function
@@ -464,10 +464,10 @@ Partial Public Class ESALCalculation
             Else : PCTHistLane6B = 0
             End If
             Try
-                ' Same rule as the base lanes: the historic lane shares must add up to exactly
-                ' 100, e.g. 70 + 30.
+                ' Same rule as the base lanes: the historic lane shares must add up to 100, e.g.
+                ' 70 + 30.
                 HTotalPCTxAADT = PerBack0 + PerBack2 + PerHist3B + PCTHistLane4B + PCTHistLane5B + PCTHistLane6B
-                If HTotalPCTxAADT <> 100 Then
+                If Math.Abs(HTotalPCTxAADT - 100) > 0.000000001 Then
                     MessageBox.Show("The sum of % historic year AADT by all lanes must be 100.")
                     CheckDataEntryCorrect = False
                     Exit Function
