@@ -97,11 +97,77 @@ Public Class MechanisticTests
                 f = EvroVel.My.MyProject.Forms.Main.MdiChildren.OfType(Of EvroVel.MechanisticDesign)().Single()
                 Assert.Equal("Layer 3", f.L3NameTxt.Text)
                 Assert.Equal("6", f.L3ThickTxt.Text)
+                ' File > Save and Analyze write layer 4's mix from its own boxes.
+                f.TAI4CkBx.Checked = True : f.A4AirTxt.Text = "7" : f.A4AspTxt.Text = "5" : f.A4DenTxt.Text = "145"
+                f.Activate()
+                EvroVel.My.MyProject.Forms.Main.SaveToolStripMenuItem.PerformClick()
+                Assert.Equal({"7", "5", "145"}, {book.FpSpread1.Sheets("Mechanistic").Cells(28, 4).Text, book.FpSpread1.Sheets("Mechanistic").Cells(29, 4).Text, book.FpSpread1.Sheets("Mechanistic").Cells(30, 4).Text})
+                f.A4AirTxt.Text = "6"
                 f.L1SprMTxt.Text = "300"
                 f.AnalyzeButton.PerformClick()
             End Sub)
+        Assert.Equal("6", CStr(Cell(book, 28, 4)))
         Assert.True(CDbl(Cell(book, 23, 9)) < boussinesq(5.01) * 0.9)
         Assert.InRange(CDbl(Cell(book, 24, 9)), boussinesq(5.01) * 0.99, boussinesq(5.01) * 1.01)
+    End Sub
+
+    <Fact>
+    Public Sub EntriesAreCheckedAsTyped()
+        Dim f = OpenDesign(NewProject("MechChecks"))
+        Run(Sub() f.AnalyzeButton.PerformClick())
+        Assert.StartsWith("The name and thickness for Layer #1", Messages.Last())
+        Messages.Clear()
+        Run(Sub()
+                ' Text in a Poisson's ratio box stays as typed when the box is left.
+                f.L2SprPTxt.Text = "abc"
+                GetType(Control).GetMethod("OnLeave", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f.L2SprPTxt, {EventArgs.Empty})
+                Assert.Equal("abc", f.L2SprPTxt.Text)
+                ' Three layers, and season shares that add to 100 only on paper in Double.
+                Dim m = EvroVel.My.MyProject.Forms.Main
+                Dim labels = {f.SelectLayerLbl1, f.SelectLayerLbl2, f.SelectLayerLbl3}
+                For i = 0 To 2
+                    ClickOn(labels(i))
+                    DoubleClickRow(m.MdiChildren.OfType(Of EvroVel.SelectLayers)().Single().FpSpread1, i + 1)
+                Next
+                f.L1ThickTxt.Text = "2" : f.L2ThickTxt.Text = "3"
+                f.SpringPTxt.Text = "25.5" : f.SummerPTxt.Text = "30.3" : f.FallPTxt.Text = "33.4" : f.WinterPTxt.Text = "10.8"
+                f.AnalyzeButton.PerformClick()
+            End Sub)
+        Assert.Empty(Messages)
+    End Sub
+
+    <Fact>
+    Public Sub DeletingALookupRowAsksToSaveOnLeave()
+        Dim data = {"SelectLayers.xml", "SelectLocations.xml"}.Select(Function(n) IO.Path.Combine(Application.StartupPath, "Data", n)).ToArray()
+        Dim original = data.Select(Function(d) IO.File.ReadAllBytes(d)).ToArray()
+        Dim f = OpenDesign(NewProject("MechLookups"))
+        Try
+            Run(Sub()
+                    Dim m = EvroVel.My.MyProject.Forms.Main
+                    ClickOn(f.SelectLayerLbl1)
+                    Dim layers = m.MdiChildren.OfType(Of EvroVel.SelectLayers)().Single()
+                    ClickOn(f.SelectLocLbl)
+                    Dim locations = m.MdiChildren.OfType(Of EvroVel.SelectLocations3)().Single()
+                    For Each lookup As Form In {layers, locations}
+                        Dim spread = lookup.Controls.Find("FpSpread1", True).OfType(Of FarPoint.Win.Spread.FpSpread)().Single()
+                        Dim third As String = spread.ActiveSheet.Cells(3, 0).Text
+                        For k = 1 To 2
+                            GetType(Control).GetMethod("OnKeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(spread, {New KeyEventArgs(Keys.Down)})
+                        Next
+                        ' A second Delete without a new selection removes nothing more.
+                        CType(lookup.Controls.Find("cmdDeleteRecord", True).Single(), Button).PerformClick()
+                        CType(lookup.Controls.Find("cmdDeleteRecord", True).Single(), Button).PerformClick()
+                        Assert.Equal(third, spread.ActiveSheet.Cells(2, 0).Text)
+                        Answers.Enqueue("No")
+                        CType(lookup.Controls.Find("cmdLeave", True).Single(), Button).PerformClick()
+                    Next
+                End Sub)
+        Finally
+            For k = 0 To 1
+                IO.File.WriteAllBytes(data(k), original(k))
+            Next
+        End Try
+        Assert.Equal({"Do you want to save modifications?", "Do you want to save modifications?"}, Messages)
     End Sub
 
     <Fact>
