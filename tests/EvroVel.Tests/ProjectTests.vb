@@ -32,6 +32,16 @@ Public Class ProjectTests
             End Sub)
         Dim info = Child(Of EvroVel.BasicProjectData)("Project Info")
         Assert.NotNull(info)
+        ' Before the first save there is no workbook, and the modules open nothing.
+        Run(Sub()
+                m.ESALCalculationToolStripMenuItem.PerformClick()
+                m.MechanisticDesignMethodToolStripMenuItem.PerformClick()
+                m.ViewMechanisticAnalysisOutputToolStripMenuItem.PerformClick()
+                m.ExcessFinesDesignToolStripMenuItem.PerformClick()
+                m.LifeCycleCostAnalysisToolStripMenuItem.PerformClick()
+                Assert.Equal({"Opening Selection", "Project Info"}, m.MdiChildren.Where(Function(c) c.Visible).Select(Function(c) c.Text).ToArray())
+                Assert.Equal(Cursors.Default, m.Cursor)
+            End Sub)
         Run(Sub()
                 info.ProjectNameTxt.Text = "Road"
                 info.ProjectNumberTxt.Text = "P-1"
@@ -127,6 +137,12 @@ Public Class ProjectTests
         Answers.Enqueue(copy)
         Answers.Enqueue("No")
         Run(Sub()
+                ' The workbook and four more windows.
+                m.ContentsToolStripMenuItem.PerformClick()
+                m.ContentsToolStripMenuItem.PerformClick()
+                m.AboutToolStripMenuItem.PerformClick()
+                m.AboutToolStripMenuItem.PerformClick()
+                Assert.Equal(5, m.MdiChildren.Length)
                 book.Activate()
                 m.CopyToToolStripMenuItem.PerformClick()
             End Sub)
@@ -135,6 +151,37 @@ Public Class ProjectTests
         Assert.Equal(copy, FilePath(book))
         Assert.EndsWith("Dam 2.xml", EvroVel.gFileName)
         Assert.NotNull(Child(Of EvroVel.BasicProjectData)("Project Info"))
+    End Sub
+
+    <Fact>
+    Public Sub SaveAsXmlWritesTheProjectToTheChosenFileAndOpensIt()
+        Dim book = NewProject("Weir")
+        Dim original As String = FilePath(book)
+        Dim m = CurrentMain()
+        ' A cancelled save dialog leaves everything as it was.
+        Run(Sub()
+                book.Activate()
+                m.XMLToolStripMenuItem.PerformClick()
+            End Sub)
+        Assert.Empty(Messages)
+        Assert.Same(book, Child(Of EvroVel.TotalResults)("Workbook: Weir"))
+        Assert.Equal(original, FilePath(book))
+        Dim saved As String = IO.Path.Combine(TempFolder(), "Weir 2.xml")
+        Answers.Enqueue(saved)
+        Run(Sub()
+                m.ContentsToolStripMenuItem.PerformClick()
+                m.ContentsToolStripMenuItem.PerformClick()
+                m.AboutToolStripMenuItem.PerformClick()
+                m.AboutToolStripMenuItem.PerformClick()
+                Assert.Equal(5, m.MdiChildren.Length)
+                book.Activate()
+                m.XMLToolStripMenuItem.PerformClick()
+            End Sub)
+        Assert.Equal({"Save data on the opened forms?"}, Messages.Take(1))
+        Assert.DoesNotContain(Messages, Function(t) t.StartsWith("A project is already opened"))
+        book = Child(Of EvroVel.TotalResults)("Workbook: Weir")
+        Assert.Equal(saved, FilePath(book))
+        Assert.Equal(1, Run(Function() m.MdiChildren.OfType(Of EvroVel.TotalResults)().Count()))
     End Sub
 
     <Fact>
