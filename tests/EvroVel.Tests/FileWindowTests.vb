@@ -51,6 +51,14 @@ Public Class FileWindowTests
             End Sub)
         Assert.Equal({"Save data on the opened forms?"}, Messages)
         Assert.Contains("2031", IO.File.ReadAllText(path))
+        ' Answered No, the file is left as it was.
+        wb = OpenExisting(path)
+        Run(Sub()
+                wb.FpSpread1.Sheets("ESAL").Cells(2, 2).Text = "2040"
+                Answers.Enqueue("No")
+                EvroVel.My.MyProject.Forms.Main.CloseToolStripMenuItem.PerformClick()
+            End Sub)
+        Assert.Contains("2031", IO.File.ReadAllText(path))
     End Sub
 
     <Fact>
