@@ -1,5 +1,5 @@
 ' Stands in for the missing native layered-elastic routine WES5FRONT of EVERSERS.DLL. Written from the
-' caller's contract (MechanisticDesign.6.vb, WesleaCalcRLC; shared/wes5front.md), not from the
+' caller's contract (MechanisticDesign.LayeredElasticRun.vb, WesleaCalcRLC; shared/wes5front.md), not from the
 ' original: multilayer linear-elastic response of fully bonded layers on a half-space under uniform
 ' circular loads, superposed at the evaluation point.
 '
