@@ -10,7 +10,7 @@ Partial Public Class ExcessFineDesign
     Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
 
         Dim OutputResults As TotalResults
-        Dim NoOfDeigns As Integer
+        Dim NoOfDesigns As Integer
         Dim Counti As Integer
         Dim count As Integer
 
@@ -121,12 +121,12 @@ Partial Public Class ExcessFineDesign
 
             ' The label text is converted implicitly to Integer. Non-numeric text throws
             ' InvalidCastException, and a count of 0 or less skips the loop.
-            NoOfDeigns = lblNDesigns.Text 'Getting the number of mixture designs that needs Asphalt Thickness
+            NoOfDesigns = lblNDesigns.Text 'Getting the number of mixture designs that needs Asphalt Thickness
             Dim ii As Integer
 
             ' Design ii goes to row row + ii - 1, so the 12 design slots fill rows 15 to 26, the
             ' same block rebuilt above. Case Else serves every ii from 12 up.
-            For ii = 1 To NoOfDeigns
+            For ii = 1 To NoOfDesigns
 
                 Select Case ii
 

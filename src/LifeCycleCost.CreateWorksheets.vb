@@ -17,7 +17,7 @@ Partial Public Class LifeCycleCost
     ''' records the method counts and marks the analysis data as changed. The wait cursor is set at
     ''' the start and every exit path puts it back.
     ''' </summary>
-    Private Sub Button1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles CreateWSButton.Click
+    Private Sub CreateWSButton_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles CreateWSButton.Click
         'new number
         Dim k As Integer
         'old number

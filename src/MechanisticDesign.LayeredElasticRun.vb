@@ -17,7 +17,7 @@ Partial Public Class MechanisticDesign
         x = Mid(x, 1, 13)
         Return Space(13 - Len(x)) & x
     End Function
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AnalyzeButton.Click
+    Private Sub AnalyzeButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AnalyzeButton.Click
         If CheckDataEntryCorrect() = False Then Exit Sub 'If the user input data has not been inputted yet, then do not proceed
         If UnitType1.Checked = True Then MetricsToUSCustomary() 'If the user had entered in metric, then convert to US customary to run program
         CreateVariableArrays()
