@@ -599,10 +599,10 @@ Partial Public Class LifeCycleCost
         Dim PathLCC As String
         ' Drops the last four characters, a four-character extension, and appends the suffix, so
         ' "road.xml" becomes "road-lcca.xml". A path shorter than four characters makes Mid throw
-        ' ArgumentException.
-        PathLCC = Mid(TotalResults.FpSpread1.Sheets("Project Info").Cells(10, 1).Text, 1, MinimumLengthName - 4) & "-lcca.xml"
+        ' ArgumentException, which the Catch below reports.
         Dim fs1 As Stream = Nothing
         Try
+            PathLCC = Mid(TotalResults.FpSpread1.Sheets("Project Info").Cells(10, 1).Text, 1, MinimumLengthName - 4) & "-lcca.xml"
             fs1 = File.Create(PathLCC, 2)
             If Not (fs1 Is Nothing) Then
                 FpSpread1.Save(fs1, False)
@@ -671,9 +671,9 @@ Partial Public Class LifeCycleCost
 
         MinimumLengthName = Len(TotalResults.FpSpread1.Sheets("Project Info").Cells(10, 1).Text)
         Dim PathLCC As String
-        PathLCC = Mid(TotalResults.FpSpread1.Sheets("Project Info").Cells(10, 1).Text, 1, MinimumLengthName - 4) & "-lcca.xml"
         Dim fs1 As Stream = Nothing
         Try
+            PathLCC = Mid(TotalResults.FpSpread1.Sheets("Project Info").Cells(10, 1).Text, 1, MinimumLengthName - 4) & "-lcca.xml"
             fs1 = File.Create(PathLCC, 2)
             If Not (fs1 Is Nothing) Then
                 FpSpread1.Save(fs1, False)

@@ -57,8 +57,8 @@ Partial Public Class Main
                         ' characters) keeps 12 and becomes "C:\Jobs\road-lcca.xml". The path must
                         ' be at least four characters long.
                         Dim NewPath As Integer = Len(LocalResultsForm.FpSpread1.Sheets("Project Info").Cells(10, 1).Text)
-                        Dim LCCAFilename As String = Mid(LocalResultsForm.FpSpread1.Sheets("Project Info").Cells(10, 1).Text, 1, NewPath - 4) + "-lcca.xml"
                         Try
+                            Dim LCCAFilename As String = Mid(LocalResultsForm.FpSpread1.Sheets("Project Info").Cells(10, 1).Text, 1, NewPath - 4) + "-lcca.xml"
                             ' Any existing file at this path is replaced.
                             NewStream = File.Create(LCCAFilename, FileMode.Create)
                             If Not (NewStream Is Nothing) Then
@@ -177,8 +177,8 @@ Partial Public Class Main
                 Dim NewPath As Integer = Len(LocalResultsForm.FpSpread1.Sheets("Project Info").Cells(10, 1).Text)
                 ' The same name rule as in SaveDataAllModules: the workbook path minus its last
                 ' four characters, plus "-lcca.xml".
-                Dim LCCAFilename As String = Mid(LocalResultsForm.FpSpread1.Sheets("Project Info").Cells(10, 1).Text, 1, NewPath - 4) + "-lcca.xml"
                 Try
+                    Dim LCCAFilename As String = Mid(LocalResultsForm.FpSpread1.Sheets("Project Info").Cells(10, 1).Text, 1, NewPath - 4) + "-lcca.xml"
                     NewStream_0 = File.Create(LCCAFilename, FileMode.Create)
                     If Not (NewStream_0 Is Nothing) Then
                         NewLCCAForm.FpSpread1.Save(NewStream_0, False)
