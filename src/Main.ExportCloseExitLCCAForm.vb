@@ -252,20 +252,6 @@ Partial Public Class Main
                         Else
                             frmWorkbook2.DataChanged = False
                             frmWorkbook2.DataChangedfromMain = False
-                            Try
-                                If (myStream IsNot Nothing) Then
-                                    frmWorkbook2.FpSpread1.Save(myStream, False)
-                                    frmWorkbook2.DataChanged = False
-                                    frmWorkbook2.DataChangedfromMain = False
-                                End If
-                            Catch Ex As Exception
-                                MessageBox.Show("Cannot save file to disk. Original error: " & Ex.Message)
-                                Me.Cursor = Cursors.Default
-                            Finally
-                                If (myStream IsNot Nothing) Then
-                                    myStream.Close()
-                                End If
-                            End Try
                         End If
 
                     End If
