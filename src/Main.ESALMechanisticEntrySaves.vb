@@ -187,8 +187,8 @@ Partial Public Class Main
                 SimpDesign.FpSpread1.Sheets("Mechanistic").Cells(7, 1).Value = Mech.SummerPTxt.Text          'Summer Percent
                 SimpDesign.FpSpread1.Sheets("Mechanistic").Cells(8, 1).Value = Mech.FallPTxt.Text          'Fall Percent
                 SimpDesign.FpSpread1.Sheets("Mechanistic").Cells(9, 1).Value = Mech.WinterPTxt.Text          'Winter Percent
-                SimpDesign.FpSpread1.Sheets("Mechanistic").Cells(10, 1).Value = ParseOrZero(Mech.SpringPTxt.Text) _
-                + ParseOrZero(Mech.SummerPTxt.Text) + ParseOrZero(Mech.FallPTxt.Text) + ParseOrZero(Mech.WinterPTxt.Text)
+                SimpDesign.FpSpread1.Sheets("Mechanistic").Cells(10, 1).Value = Val(Mech.SpringPTxt.Text) _
+                + Val(Mech.SummerPTxt.Text) + Val(Mech.FallPTxt.Text) + Val(Mech.WinterPTxt.Text)
                 ' Layer blocks are 5 rows apart. Layer n has its name in row 15+5(n-1) and its
                 ' thickness in row 14+5(n-1), with the label in column 0 and the value in column
                 ' 1. Example: layer 3 uses rows 25 and 24.
@@ -343,12 +343,6 @@ Partial Public Class Main
         Next
 
     End Sub
-
-    Private Function ParseOrZero(ByVal text As String) As Double
-        Dim value As Double
-        If Double.TryParse(text, value) Then Return value
-        Return 0
-    End Function
 
 #End Region
 
