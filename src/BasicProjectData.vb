@@ -363,8 +363,8 @@ Public Class BasicProjectData
     End Sub
 
     Private Sub cmdDesign_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdDesign.Click
-        ' This is preset True because SaveData clears it only when the save dialog is cancelled.
-        ' Saving into an already open workbook leaves it True.
+        ' This is preset True because SaveData clears it only when the save dialog is cancelled or
+        ' the new file can't be written. Saving into an already open workbook leaves it True.
         gNewProjectValid = True
         SaveData()
         'Check to see if it was successfully created
@@ -438,7 +438,7 @@ Public Class BasicProjectData
             saveFileDialog1.FileName = ProjectNameTxt.Text
             If saveFileDialog1.ShowDialog() = System.Windows.Forms.DialogResult.OK Then
                 Try
-                    myStream = saveFileDialog1.OpenFile()
+                    myStream = System.IO.File.Create(saveFileDialog1.FileName)
                     If (myStream IsNot Nothing) Then
                         ' Code to write the stream goes here.
                         TotalChild.FpSpread1.Sheets("Project Info").Cells(10, 1).Text = saveFileDialog1.FileName()
@@ -451,7 +451,9 @@ Public Class BasicProjectData
                 Catch Ex As Exception
                     MessageBox.Show("Cannot save file to the location. " & _
                     "Original error: " & Ex.Message)
+                    TotalChild.Close()
                     Me.Cursor = Cursors.Default
+                    gNewProjectValid = False
                     Exit Sub
                 Finally
                     ' Check this again, since we need to make sure we didn't throw an exception on open.
@@ -460,8 +462,8 @@ Public Class BasicProjectData
                     End If
                 End Try
             Else
-                ' Cancelling the dialog discards the new workbook and clears gNewProjectValid, so
-                ' the calling button skips opening the next form.
+                ' Cancelling the dialog discards the new workbook and clears gNewProjectValid, as a
+                ' failed save does, so the calling button skips opening the next form.
                 TotalChild.Close()
                 ProjectInfoDataChanged = False
                 Me.Cursor = Cursors.Default

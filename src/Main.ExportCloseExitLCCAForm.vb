@@ -29,9 +29,9 @@ Partial Public Class Main
             If saveFileDialog1.ShowDialog() = DialogResult.OK Then
                 Try
                     Me.Cursor = Cursors.WaitCursor
-                    ' The stream comes from the dialog and is closed in Finally whether or not the
-                    ' save succeeds.
-                    myStream = saveFileDialog1.OpenFile()
+                    ' The stream is the chosen file, created here, and is closed in Finally whether
+                    ' or not the save succeeds.
+                    myStream = File.Create(saveFileDialog1.FileName)
                     If (myStream IsNot Nothing) Then
                         Me.Cursor = Cursors.WaitCursor
                         frmWorkbook2.FpSpread1.SaveExcel(myStream, FarPoint.Excel.ExcelSaveFlags.SaveAsFiltered)
@@ -63,7 +63,7 @@ Partial Public Class Main
 
             If saveFileDialog1.ShowDialog() = DialogResult.OK Then
                 Try
-                    myStream = saveFileDialog1.OpenFile()
+                    myStream = File.Create(saveFileDialog1.FileName)
                     If (myStream IsNot Nothing) Then
                         Me.Cursor = Cursors.WaitCursor
                         frmLCCA.FpSpread1.SaveExcel(myStream, FarPoint.Excel.ExcelSaveFlags.SaveAsFiltered)

@@ -210,9 +210,9 @@ Partial Public Class Main
 
             If SaveFileDialog1.ShowDialog() = System.Windows.Forms.DialogResult.OK Then
                 Try
-                    ' OpenFile creates or truncates the chosen file. A cancelled dialog ends the
+                    ' File.Create creates or truncates the chosen file. A cancelled dialog ends the
                     ' handler before step 2.
-                    myStream = SaveFileDialog1.OpenFile()
+                    myStream = System.IO.File.Create(SaveFileDialog1.FileName)
 
                     If Not (myStream Is Nothing) Then
                         LCCAFileLoc = SaveFileDialog1.FileName
@@ -624,7 +624,7 @@ Partial Public Class Main
                     'Set the cursor to the hourglass
                     Me.Cursor = Cursors.WaitCursor
 
-                    myStream = SaveFileDialog1.OpenFile()
+                    myStream = System.IO.File.Create(SaveFileDialog1.FileName)
                     If Not (myStream Is Nothing) Then
 
                         fm.FpSpread1.Save(myStream, False)

@@ -32,6 +32,23 @@ Public Class FileWindowTests
     End Sub
 
     <Fact>
+    Public Sub ExportToExcelWritesTheChosenFileOrSaysWhyNot()
+        Dim wb = NewProject("ExportJob")
+        Dim path As String = IO.Path.Combine(TempFolder(), "ExportJob.xls")
+        For Each target In {path, "/proc/ExportJob.xls"}
+            Answers.Enqueue(target)
+            Run(Sub()
+                    wb.Activate()
+                    EvroVel.My.MyProject.Forms.Main.ExcelToolStripMenuItem.PerformClick()
+                End Sub)
+        Next
+        Assert.True(New IO.FileInfo(path).Length > 0)
+        Assert.Equal(1, Messages.Count)
+        Assert.StartsWith("Cannot save file to the location. ", Messages(0))
+        Assert.Equal(Cursors.Default, Run(Function() EvroVel.My.MyProject.Forms.Main.Cursor))
+    End Sub
+
+    <Fact>
     Public Sub CloseAllSavesTheWorkbookAndClosesEveryWindow()
         Dim wb = NewProject("CloseJob")
         Dim path As String = Run(Function() wb.FpSpread1.Sheets("Project Info").Cells(10, 1).Text)

@@ -70,6 +70,22 @@ Public Class ProjectTests
     End Sub
 
     <Fact>
+    Public Sub ANewProjectThatCannotBeSavedOpensNoFurtherForm()
+        Dim m = MainWindow()
+        Run(Sub()
+                m.CreateNewProject()
+                Dim info = m.MdiChildren.OfType(Of EvroVel.BasicProjectData)().Last()
+                info.ProjectNameTxt.Text = "Locked"
+                ' /proc takes no new files, whoever runs the program.
+                Answers.Enqueue("/proc/Locked.xml")
+                info.cmdDesign.PerformClick()
+            End Sub)
+        Assert.Contains(Messages, Function(t) t.StartsWith("Cannot save file to the location. "))
+        Assert.Null(Child(Of EvroVel.ESALCalculation)("ESAL"))
+        Assert.Null(Child(Of EvroVel.TotalResults)("Workbook"))
+    End Sub
+
+    <Fact>
     Public Sub OpenExistingShowsTheProjectAndRefusesLccaFilesAndASecondWorkbook()
         Dim path As String = FilePath(NewProject("Bridge"))
         Dim m = MainWindow()
@@ -166,6 +182,15 @@ Public Class ProjectTests
         Assert.Empty(Messages)
         Assert.Same(book, Child(Of EvroVel.TotalResults)("Workbook: Weir"))
         Assert.Equal(original, FilePath(book))
+        ' A file that can't be written is reported, and the project stays where it was.
+        Answers.Enqueue("/proc/Weir.xml")
+        Run(Sub()
+                book.Activate()
+                m.XMLToolStripMenuItem.PerformClick()
+            End Sub)
+        Assert.Contains(Messages, Function(t) t.StartsWith("Cannot save file to the location. "))
+        Assert.Equal(original, FilePath(book))
+        Messages.Clear()
         Dim saved As String = IO.Path.Combine(TempFolder(), "Weir 2.xml")
         Answers.Enqueue(saved)
         Run(Sub()
