@@ -122,7 +122,7 @@ Partial Public Class LCCACalc2
         For i As Integer = 1 To PCNumber
             Dim lccaPV As Single = 0
             Dim NoAct As Integer
-            Dim SalvAge As Single
+            Dim SalvAge As Single = 0
 
             Dim j As Integer = 1
             ' Activities are summed up to the first one whose PV is exactly 0, and that one is not
@@ -383,7 +383,7 @@ Partial Public Class LCCACalc2
             End If
         Next
         For k As Integer = 1 To NoAct
-            lccaDetailedPlans(strMbr, k).Description = 0
+            lccaDetailedPlans(strMbr, k).Description = Nothing
             lccaDetailedPlans(strMbr, k).Year = 0
             lccaDetailedPlans(strMbr, k).EstServLife = 0
             lccaDetailedPlans(strMbr, k).AgCosts = 0

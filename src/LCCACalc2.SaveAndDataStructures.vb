@@ -186,6 +186,7 @@ Partial Public Class LCCACalc2
 
             For b1 = 1 To k1
                 npv = 0
+                remain_life = 0
                 j1 = 1
                 ' An alternative's activity list ends at the first entry whose PV is 0; Activities
                 ' counts the entries before it, e.g. PVs at 1 to 3 and 0 at 4 give 3. Setting j1

@@ -2,10 +2,12 @@ Public Class SelectActivity
     Public bolDataChange As Boolean = False
 
     Private Sub cmdDeleteRecord_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdDeleteRecord.Click
-        ' The row index comes from the hidden label and is not reset after removal.
+        ' The row index comes from the hidden label and is reset to 0 after removal, which
+        ' disables Delete until another row is selected.
         Dim selectedRow = FpSpread1.ActiveSheet.Rows(CInt(lblSelectedRow.Text))
         selectedRow.Remove()
         bolDataChange = True
+        lblSelectedRow.Text = 0
     End Sub
 
     Private Sub cmdLeave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdLeave.Click

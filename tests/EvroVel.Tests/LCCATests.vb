@@ -176,6 +176,25 @@ Public Class LCCATests
     End Sub
 
     <Fact>
+    Public Sub AScenarioWhoseStepsEndBeforeSalvageShowsNoRemainingLife()
+        Dim lcca = OpenFilled()
+        Dim sheet = Run(Function() Child(Of EvroVel.TotalResults)("Workbook").FpSpread1.Sheets("LCCA"))
+        Run(Sub()
+                ' Mill and Fill in 2025 with a 30-year life leaves 5 years at 2050.
+                TypeScenario(lcca, {"Mill and Fill", "30", "400000", "5", "500"})
+                ' A step that costs nothing has a present worth of 0, which ends the list before Salvage.
+                TypeScenario(lcca, {"Reconstruction", "20", "1200000", "15", "2000"}, {"Do Nothing", "8", "0", "0", "0"})
+            End Sub)
+        For Each command As String In {"Run LCCA", "Save"}
+            Run(Sub()
+                    If command = "Save" Then lcca.cmdSave.PerformClick() Else lcca.cmdRunLCCA.PerformClick()
+                    Dim life = Function(scenario As String) If(sheet.Cells(6, 0).Text = scenario, sheet.Cells(6, 3).Text, sheet.Cells(7, 3).Text)
+                    Assert.Equal({"5", "0"}, {life("1"), life("2")})
+                End Sub)
+        Next
+    End Sub
+
+    <Fact>
     Public Sub EmptyOrNonNumericEntriesGetTheCodesMessages()
         Dim lcca = OpenFilled()
         Run(Sub()
@@ -225,11 +244,14 @@ Public Class LCCATests
                         GetType(Control).GetMethod("OnKeyDown", Hidden).Invoke(Lookup().FpSpread1, {New KeyEventArgs(Keys.Down)})
                     Next
                     Lookup().cmdDeleteRecord.PerformClick()
+                    ' A second Delete without a new selection removes nothing more.
+                    Lookup().cmdDeleteRecord.PerformClick()
                     Lookup().cmdSaveModifications.PerformClick()
                     Lookup().cmdLeave.PerformClick()
                     lcca.cmdSelect.PerformClick()
                     Assert.Equal("Reconstruction", Lookup().FpSpread1.Sheets(0).Cells(4, 0).Text)
                     Assert.Equal("", Lookup().FpSpread1.Sheets(0).Cells(5, 0).Text)
+                    Assert.Equal(24, Lookup().FpSpread1.Sheets(0).RowCount)
                 End Sub)
         Finally
             IO.File.WriteAllBytes(data, original)
