@@ -6,7 +6,7 @@ Imports System.Drawing.Drawing2D
 Partial Public Class MechanisticDesign
     Inherits System.Windows.Forms.Form
     ''' <summary>
-    ''' Converts every filled input box on the form from metric to US units in place, and relabels
+    ''' Converts every numeric input box on the form from metric to US units in place, and relabels
     ''' the unit captions. It assumes the boxes hold metric values when called; calling it twice
     ''' converts them twice.
     ''' </summary>
@@ -21,176 +21,176 @@ Partial Public Class MechanisticDesign
         FallModul_unit.Text = "(Ksi)"
         WinModul_unit.Text = "(Ksi)"
         Density_unit.Text = "(pcf)"
-        If TirePressureTxt.Text <> vbNullString Then
+        If IsNumeric(TirePressureTxt.Text) Then
             ' Math.Round with no mode rounds halves to even, so 2.5 becomes 2 and 3.5 becomes 4.
             TirePressureTxt.Text = Math.Round((Convert.ToDouble(TirePressureTxt.Text) * MegaPascalToKsi), 0)
         End If
-        If TireLoadTxt.Text <> vbNullString Then
+        If IsNumeric(TireLoadTxt.Text) Then
             TireLoadTxt.Text = Math.Round((Convert.ToDouble(TireLoadTxt.Text) * NewtonsToPounds), 0)
         End If
-        If (LX_1.Text <> vbNullString) Then
+        If IsNumeric(LX_1.Text) Then
             ' Lengths keep two decimals, so each unit toggle rounds again and a round trip can
             ' drift. If the factor is 1/25.4, 25 mm becomes 0.98 in and converts back to about
             ' 24.89 mm.
             LX_1.Text = Math.Round(Convert.ToDouble(LX_1.Text) * MillimetersToInches, 2)
         End If
-        If (LX_2.Text <> vbNullString) Then
+        If IsNumeric(LX_2.Text) Then
             LX_2.Text = Math.Round(Convert.ToDouble(LX_2.Text) * MillimetersToInches, 2)
         End If
-        If (LX_3.Text <> vbNullString) Then
+        If IsNumeric(LX_3.Text) Then
             LX_3.Text = Math.Round(Convert.ToDouble(LX_3.Text) * MillimetersToInches, 2)
         End If
-        If (LX_4.Text <> vbNullString) Then
+        If IsNumeric(LX_4.Text) Then
             LX_4.Text = Math.Round(Convert.ToDouble(LX_4.Text) * MillimetersToInches, 2)
         End If
-        If (LX_5.Text <> vbNullString) Then
+        If IsNumeric(LX_5.Text) Then
             LX_5.Text = Math.Round(Convert.ToDouble(LX_5.Text) * MillimetersToInches, 2)
         End If
-        If (LX_6.Text <> vbNullString) Then
+        If IsNumeric(LX_6.Text) Then
             LX_6.Text = Math.Round(Convert.ToDouble(LX_6.Text) * MillimetersToInches, 2)
         End If
-        If (LY_1.Text <> vbNullString) Then
+        If IsNumeric(LY_1.Text) Then
             LY_1.Text = Math.Round(Convert.ToDouble(LY_1.Text) * MillimetersToInches, 2)
         End If
-        If (LY_2.Text <> vbNullString) Then
+        If IsNumeric(LY_2.Text) Then
             LY_2.Text = Math.Round(Convert.ToDouble(LY_2.Text) * MillimetersToInches, 2)
         End If
-        If (LY_3.Text <> vbNullString) Then
+        If IsNumeric(LY_3.Text) Then
             LY_3.Text = Math.Round(Convert.ToDouble(LY_3.Text) * MillimetersToInches, 2)
         End If
-        If (LY_4.Text <> vbNullString) Then
+        If IsNumeric(LY_4.Text) Then
             LY_4.Text = Math.Round(Convert.ToDouble(LY_4.Text) * MillimetersToInches, 2)
         End If
-        If (LY_5.Text <> vbNullString) Then
+        If IsNumeric(LY_5.Text) Then
             LY_5.Text = Math.Round(Convert.ToDouble(LY_5.Text) * MillimetersToInches, 2)
         End If
-        If (LY_6.Text <> vbNullString) Then
+        If IsNumeric(LY_6.Text) Then
             LY_6.Text = Math.Round(Convert.ToDouble(LY_6.Text) * MillimetersToInches, 2)
         End If
-        If (EX_1.Text <> vbNullString) Then
+        If IsNumeric(EX_1.Text) Then
             EX_1.Text = Math.Round(Convert.ToDouble(EX_1.Text) * MillimetersToInches, 2)
         End If
-        If (EX_2.Text <> vbNullString) Then
+        If IsNumeric(EX_2.Text) Then
             EX_2.Text = Math.Round(Convert.ToDouble(EX_2.Text) * MillimetersToInches, 2)
         End If
-        If (EX_3.Text <> vbNullString) Then
+        If IsNumeric(EX_3.Text) Then
             EX_3.Text = Math.Round(Convert.ToDouble(EX_3.Text) * MillimetersToInches, 2)
         End If
-        If (EX_4.Text <> vbNullString) Then
+        If IsNumeric(EX_4.Text) Then
             EX_4.Text = Math.Round(Convert.ToDouble(EX_4.Text) * MillimetersToInches, 2)
         End If
-        If (EX_5.Text <> vbNullString) Then
+        If IsNumeric(EX_5.Text) Then
             EX_5.Text = Math.Round(Convert.ToDouble(EX_5.Text) * MillimetersToInches, 2)
         End If
-        If (EX_6.Text <> vbNullString) Then
+        If IsNumeric(EX_6.Text) Then
             EX_6.Text = Math.Round(Convert.ToDouble(EX_6.Text) * MillimetersToInches, 2)
         End If
-        If (EY_1.Text <> vbNullString) Then
+        If IsNumeric(EY_1.Text) Then
             EY_1.Text = Math.Round(Convert.ToDouble(EY_1.Text) * MillimetersToInches, 2)
         End If
-        If (EY_2.Text <> vbNullString) Then
+        If IsNumeric(EY_2.Text) Then
             EY_2.Text = Math.Round(Convert.ToDouble(EY_2.Text) * MillimetersToInches, 2)
         End If
-        If (EY_3.Text <> vbNullString) Then
+        If IsNumeric(EY_3.Text) Then
             EY_3.Text = Math.Round(Convert.ToDouble(EY_3.Text) * MillimetersToInches, 2)
         End If
-        If (EY_4.Text <> vbNullString) Then
+        If IsNumeric(EY_4.Text) Then
             EY_4.Text = Math.Round(Convert.ToDouble(EY_4.Text) * MillimetersToInches, 2)
         End If
-        If (EY_5.Text <> vbNullString) Then
+        If IsNumeric(EY_5.Text) Then
             EY_5.Text = Math.Round(Convert.ToDouble(EY_5.Text) * MillimetersToInches, 2)
         End If
-        If (EY_6.Text <> vbNullString) Then
+        If IsNumeric(EY_6.Text) Then
             EY_6.Text = Math.Round(Convert.ToDouble(EY_6.Text) * MillimetersToInches, 2)
         End If
-        If (L1ThickTxt.Text <> vbNullString) Then
+        If IsNumeric(L1ThickTxt.Text) Then
             L1ThickTxt.Text = Math.Round(Convert.ToDouble(L1ThickTxt.Text) * MillimetersToInches, 2)
         End If
-        If (L2ThickTxt.Text <> vbNullString) Then
+        If IsNumeric(L2ThickTxt.Text) Then
             L2ThickTxt.Text = Math.Round(Convert.ToDouble(L2ThickTxt.Text) * MillimetersToInches, 2)
         End If
-        If (L3ThickTxt.Text <> vbNullString) Then
+        If IsNumeric(L3ThickTxt.Text) Then
             L3ThickTxt.Text = Math.Round(Convert.ToDouble(L3ThickTxt.Text) * MillimetersToInches, 2)
         End If
-        If (L4ThickTxt.Text <> vbNullString) Then
+        If IsNumeric(L4ThickTxt.Text) Then
             L4ThickTxt.Text = Math.Round(Convert.ToDouble(L4ThickTxt.Text) * MillimetersToInches, 2)
         End If
-        If (L5ThickTxt.Text <> vbNullString) Then
+        If IsNumeric(L5ThickTxt.Text) Then
             L5ThickTxt.Text = Math.Round(Convert.ToDouble(L5ThickTxt.Text) * MillimetersToInches, 2)
         End If
         ' Moduli are rounded to whole numbers after conversion, so fractional ksi values are lost
         ' on every switch to US units.
-        If (L1SprMTxt.Text <> vbNullString) Then
+        If IsNumeric(L1SprMTxt.Text) Then
             L1SprMTxt.Text = Math.Round((Convert.ToDouble(L1SprMTxt.Text) * MegaPascalToKsi), 0)
         End If
-        If (L2SprMTxt.Text <> vbNullString) Then
+        If IsNumeric(L2SprMTxt.Text) Then
             L2SprMTxt.Text = Math.Round((Convert.ToDouble(L2SprMTxt.Text) * MegaPascalToKsi), 0)
         End If
-        If (L3SprMTxt.Text <> vbNullString) Then
+        If IsNumeric(L3SprMTxt.Text) Then
             L3SprMTxt.Text = Math.Round((Convert.ToDouble(L3SprMTxt.Text) * MegaPascalToKsi), 0)
         End If
-        If (L4SprMTxt.Text <> vbNullString) Then
+        If IsNumeric(L4SprMTxt.Text) Then
             L4SprMTxt.Text = Math.Round((Convert.ToDouble(L4SprMTxt.Text) * MegaPascalToKsi), 0)
         End If
-        If (L5SprMTxt.Text <> vbNullString) Then
+        If IsNumeric(L5SprMTxt.Text) Then
             L5SprMTxt.Text = Math.Round((Convert.ToDouble(L5SprMTxt.Text) * MegaPascalToKsi), 0)
         End If
-        If (L1SumMTxt.Text <> vbNullString) Then
+        If IsNumeric(L1SumMTxt.Text) Then
             L1SumMTxt.Text = Math.Round((Convert.ToDouble(L1SumMTxt.Text) * MegaPascalToKsi), 0)
         End If
-        If (L2SumMTxt.Text <> vbNullString) Then
+        If IsNumeric(L2SumMTxt.Text) Then
             L2SumMTxt.Text = Math.Round((Convert.ToDouble(L2SumMTxt.Text) * MegaPascalToKsi), 0)
         End If
-        If (L3SumMTxt.Text <> vbNullString) Then
+        If IsNumeric(L3SumMTxt.Text) Then
             L3SumMTxt.Text = Math.Round((Convert.ToDouble(L3SumMTxt.Text) * MegaPascalToKsi), 0)
         End If
-        If (L4SumMTxt.Text <> vbNullString) Then
+        If IsNumeric(L4SumMTxt.Text) Then
             L4SumMTxt.Text = Math.Round((Convert.ToDouble(L4SumMTxt.Text) * MegaPascalToKsi), 0)
         End If
-        If (L5SumMTxt.Text <> vbNullString) Then
+        If IsNumeric(L5SumMTxt.Text) Then
             L5SumMTxt.Text = Math.Round((Convert.ToDouble(L5SumMTxt.Text) * MegaPascalToKsi), 0)
         End If
-        If (L1FallMTxt.Text <> vbNullString) Then
+        If IsNumeric(L1FallMTxt.Text) Then
             L1FallMTxt.Text = Math.Round((Convert.ToDouble(L1FallMTxt.Text) * MegaPascalToKsi), 0)
         End If
-        If (L2FallMTxt.Text <> vbNullString) Then
+        If IsNumeric(L2FallMTxt.Text) Then
             L2FallMTxt.Text = Math.Round((Convert.ToDouble(L2FallMTxt.Text) * MegaPascalToKsi), 0)
         End If
-        If (L3FallMTxt.Text <> vbNullString) Then
+        If IsNumeric(L3FallMTxt.Text) Then
             L3FallMTxt.Text = Math.Round((Convert.ToDouble(L3FallMTxt.Text) * MegaPascalToKsi), 0)
         End If
-        If (L4FallMTxt.Text <> vbNullString) Then
+        If IsNumeric(L4FallMTxt.Text) Then
             L4FallMTxt.Text = Math.Round((Convert.ToDouble(L4FallMTxt.Text) * MegaPascalToKsi), 0)
         End If
-        If (L5FallMTxt.Text <> vbNullString) Then
+        If IsNumeric(L5FallMTxt.Text) Then
             L5FallMTxt.Text = Math.Round((Convert.ToDouble(L5FallMTxt.Text) * MegaPascalToKsi), 0)
         End If
-        If (L1WinMTxt.Text <> vbNullString) Then
+        If IsNumeric(L1WinMTxt.Text) Then
             L1WinMTxt.Text = Math.Round((Convert.ToDouble(L1WinMTxt.Text) * MegaPascalToKsi), 0)
         End If
-        If (L2WinMTxt.Text <> vbNullString) Then
+        If IsNumeric(L2WinMTxt.Text) Then
             L2WinMTxt.Text = Math.Round((Convert.ToDouble(L2WinMTxt.Text) * MegaPascalToKsi), 0)
         End If
-        If (L3WinMTxt.Text <> vbNullString) Then
+        If IsNumeric(L3WinMTxt.Text) Then
             L3WinMTxt.Text = Math.Round((Convert.ToDouble(L3WinMTxt.Text) * MegaPascalToKsi), 0)
         End If
-        If (L4WinMTxt.Text <> vbNullString) Then
+        If IsNumeric(L4WinMTxt.Text) Then
             L4WinMTxt.Text = Math.Round((Convert.ToDouble(L4WinMTxt.Text) * MegaPascalToKsi), 0)
         End If
-        If (L5WinMTxt.Text <> vbNullString) Then
+        If IsNumeric(L5WinMTxt.Text) Then
             L5WinMTxt.Text = Math.Round((Convert.ToDouble(L5WinMTxt.Text) * MegaPascalToKsi), 0)
         End If
         ' Only the four asphalt layers carry a density box. Layer 5 has none.
-        If (A1DenTxt.Text <> vbNullString) Then
+        If IsNumeric(A1DenTxt.Text) Then
             A1DenTxt.Text = Math.Round((Convert.ToDouble(A1DenTxt.Text) * KgperCuMeterToLbsPerCuFoot), 0)
         End If
-        If (A2DenTxt.Text <> vbNullString) Then
+        If IsNumeric(A2DenTxt.Text) Then
             A2DenTxt.Text = Math.Round((Convert.ToDouble(A2DenTxt.Text) * KgperCuMeterToLbsPerCuFoot), 0)
         End If
-        If (A3DenTxt.Text <> vbNullString) Then
+        If IsNumeric(A3DenTxt.Text) Then
             A3DenTxt.Text = Math.Round((Convert.ToDouble(A3DenTxt.Text) * KgperCuMeterToLbsPerCuFoot), 0)
         End If
-        If (A4DenTxt.Text <> vbNullString) Then
+        If IsNumeric(A4DenTxt.Text) Then
             A4DenTxt.Text = Math.Round((Convert.ToDouble(A4DenTxt.Text) * KgperCuMeterToLbsPerCuFoot), 0)
         End If
     End Sub

@@ -132,6 +132,10 @@ Public Class MechanisticTests
                 f.L1ThickTxt.Text = "2" : f.L2ThickTxt.Text = "3"
                 f.SpringPTxt.Text = "25.5" : f.SummerPTxt.Text = "30.3" : f.FallPTxt.Text = "33.4" : f.WinterPTxt.Text = "10.8"
                 f.AnalyzeButton.PerformClick()
+                ' Text that is not a number stays as typed when the units change; the rest converts.
+                f.TirePressureTxt.Text = "12a"
+                f.UnitType1.PerformClick()
+                Assert.Equal({"12a", "50.8"}, {f.TirePressureTxt.Text, f.L1ThickTxt.Text})
             End Sub)
         Assert.Empty(Messages)
     End Sub
